@@ -1,0 +1,54 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents butGRAVBrowseCfg As Button
+    Private WithEvents chtPlayers As DataVisualization.Charting.Chart
+    Private WithEvents chtPerformance As DataVisualization.Charting.Chart
+    Friend WithEvents lstPlayers As ListViewFlickerFree
+    Friend WithEvents ColumnHeader1 As ColumnHeader
+    Friend WithEvents ColumnHeader2 As ColumnHeader
+    Friend WithEvents ColumnHeader3 As ColumnHeader
+    Friend WithEvents ColumnHeader4 As ColumnHeader
+    Friend WithEvents ColumnHeader5 As ColumnHeader
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents Label3 As Label
+    Friend WithEvents chkAutoRestartIfNotRunning As CheckBox
+    Private WithEvents chtNIC As DataVisualization.Charting.Chart
+    Friend WithEvents butINIParser As Button
+    Friend WithEvents TabPage7 As TabPage
+    Friend WithEvents TableLayoutPanel5 As TableLayoutPanel
+    Friend WithEvents txtTelnetReceive As TextBox
+    Friend WithEvents bgwTelnet As ComponentModel.BackgroundWorker
+    Friend WithEvents txtTelnetSend As TextBox
+    Friend WithEvents cmdTelnetSend As Button
+    Friend WithEvents butTelnetStart As Button
+    Friend WithEvents butTelnetStop As Button
+    Friend WithEvents butClear As Button
+    Friend WithEvents butQuickAccess As Button
+    Friend WithEvents mnuQuickTasks As ContextMenuStrip
+    Friend WithEvents mnuQuickTasksRestart As ToolStripMenuItem
+    Friend WithEvents mnuQuickTasksBackup As ToolStripMenuItem
+    Friend WithEvents mnuQuickTasksMaintenance As ToolStripMenuItem
+    Friend WithEvents mnuQuickTasksCMD1 As ToolStripMenuItem
+    Friend WithEvents mnuQuickTasksCMD2 As ToolStripMenuItem
+    Friend WithEvents Label4 As Label
+    Friend WithEvents butEmpyrionTelnetParser As Button
+    Friend WithEvents butEmpyrionPlayfields As Button
+    Friend WithEvents butEmpyrionPlayers As Button
+    Friend WithEvents butEmpyrionKick As Button
+    Friend WithEvents butEmpyrionBan As Button
+    Friend WithEvents butEmpyrionSay As Button
+    Friend WithEvents lblServerVersion As Label
+    Friend WithEvents FlowLayoutPanel2 As FlowLayoutPanel
+    Friend WithEvents lblServernameSep As Label
+    Friend WithEvents bgwUpdateCheck As ComponentModel.BackgroundWorker
+    Friend WithEvents stsBarTextUpdate As ToolStripStatusLabel
+    Friend WithEvents stsBarTextBackup As ToolStripStatusLabel
+    Friend WithEvents mnuQuickTasksIsUpdateAvailable As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents bgwUpdateCheckManual As ComponentModel.BackgroundWorker
+    Friend WithEvents lblTelnetStatus As Label
+    Friend WithEvents butNWNCommandLineGen As Button
+    Friend WithEvents Label8 As Label
+End Class

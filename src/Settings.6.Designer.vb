@@ -1,0 +1,4 @@
+Partial Class Settings
+    Inherits System.Windows.Forms.Form
+
+End Class
