@@ -464,7 +464,7 @@ Public Class ConfigParser
             ' starting from where the section text was found. Occurrance 2 therefore skips the
             ' first match.
             For count = 1 To Occurrance
-                OccurranceStartAt = InStr(OccurranceStartAt + 1, ConfigFileData, Key)
+                OccurranceStartAt = InStr(CInt(OccurranceStartAt + 1), ConfigFileData, Key)
                 If OccurranceStartAt < 1 Then
                     If ListViewIndex <> -1 Then MsgBox("Could not locate occurrance " & Occurrance & " of the key '" & Key & "' in the config file. Save failed.", MsgBoxStyle.Exclamation)
                     Return False
@@ -472,7 +472,7 @@ Public Class ConfigParser
             Next
 
             'get the next carage return after the start of the occurance
-            NextCRStartsAt = InStr(OccurranceStartAt, ConfigFileData, vbCrLf)
+            NextCRStartsAt = InStr(CInt(OccurranceStartAt), ConfigFileData, vbCrLf)
 
             If NextCRStartsAt < 1 Then
                 If ListViewIndex <> -1 Then MsgBox("Could not locate the end of the key '" & Key & "' in the config file. Save failed.", MsgBoxStyle.Exclamation)

@@ -10,7 +10,7 @@ Imports System.Threading
 Imports aQueryLib
 
 Module ProgramSpecificFunctions
-    Public instance As String
+    Public instance As String = ""
     Public cpu As New PerformanceCounter
     Public PlayerListHTML As String = ""
 
@@ -427,6 +427,52 @@ Module ProgramSpecificFunctions
 			DiscordSend(strProfileName & " - " & strAction, Config.GetOption("DiscordWebhookURL", False))
 		End If
 	End Sub
+
+	''' <summary>
+	''' Posts the message to a Discord webhook as JSON {"content": message}. A URL that is not http
+	''' or https sends nothing. Errors are swallowed and never logged, since logAction calls this.
+	''' </summary>
+	Public Sub DiscordSend(ByVal strMessage As String, ByVal strWebhookURL As String)
+		Try
+			If Not (strWebhookURL Like "http://*" Or strWebhookURL Like "https://*") Then Exit Sub
+			Using client As New System.Net.WebClient
+				client.Headers(System.Net.HttpRequestHeader.ContentType) = "application/json"
+				client.Encoding = System.Text.Encoding.UTF8
+				client.UploadString(strWebhookURL, "{""content"":" & System.Web.HttpUtility.JavaScriptStringEncode(strMessage, True) & "}")
+			End Using
+		Catch ex As Exception
+		End Try
+	End Sub
+
+	''' <summary>
+	''' This machine's first IPv4 address that is not a loopback address, or "Unknown".
+	''' </summary>
+	Public Function GetIP4Address() As String
+		Try
+			For Each nic As System.Net.NetworkInformation.NetworkInterface In System.Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces()
+				If nic.OperationalStatus <> System.Net.NetworkInformation.OperationalStatus.Up Then Continue For
+				For Each addr In nic.GetIPProperties().UnicastAddresses
+					If addr.Address.AddressFamily = System.Net.Sockets.AddressFamily.InterNetwork AndAlso Not System.Net.IPAddress.IsLoopback(addr.Address) Then Return addr.Address.ToString()
+				Next
+			Next
+		Catch ex As Exception
+		End Try
+		Return "Unknown"
+	End Function
+
+	''' <summary>
+	''' Asks the IP-echo service at ExternalIPURL for this machine's outside address; on failure the
+	''' answer is an error text.
+	''' </summary>
+	Public Function GetExternalIp() As String
+		Try
+			Using client As New System.Net.WebClient
+				Return client.DownloadString(ExternalIPURL).Trim()
+			End Using
+		Catch ex As Exception
+			Return "Error: " & ex.Message
+		End Try
+	End Function
 
 	Public Function GetFriendlyNameFile() As String
 		If Main.iniParserGenericMode = True Then

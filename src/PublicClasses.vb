@@ -18,6 +18,10 @@ End Class
 Module UpdateChecker
     Public LatestVersionURL As String = "https://www.solmedex.com/files/gameservermanagersetup.zip"
     Public LatestVersionInfoURL As String = "https://www.solmedex.com/files/gameservermanager.txt"
+    ''' <summary>
+    ''' A plain-HTTP service that answers with the caller's address; GetExternalIp asks it.
+    ''' </summary>
+    Public ExternalIPURL As String = "http://checkip.amazonaws.com/"
     Public WebsiteVersion As String
     Public WebsiteUpgradeAvailable As Boolean
     ''' <summary>

@@ -78,28 +78,19 @@ Public Class ServerWindow
             My.Settings.Save()
         End If
 
-        Main.UnHookWin()
-
         ' With KillOnExit False the server is left running when the window closes.
         If KillOnExit = True Then
 
             If s._local = True Then
-                If CheckServerRunning.isRunning(s._FilePath) = True Then
+                If IsProcessRunning(s._FilePath) = True Then
                     'Kill Program
-                    Main.KillSub(s._FilePath)
+                    KillProcessWithFileName(s._FilePath)
                 End If
 
             Else
                 'External
-                Main.SendTelnetCommand(s, "", 0) 'close
+                Main.TelnetSend(s._Telnet_ShutdownCMD) 'close
             End If
-        End If
-    End Sub
-
-    Private Sub ServerWindow_MouseClick(sender As Object, e As MouseEventArgs) Handles MyBase.MouseClick
-        'Sub Forms Mouse Click
-        If e.Button = Windows.Forms.MouseButtons.XButton1 = True Then 'Thumb Button
-            Main.ServerButtonClick(s)
         End If
     End Sub
 End Class
