@@ -111,7 +111,7 @@ Public Class GRAVINIParser
                 Case 4
                     strSortSQL = " [Filename] " & GetOrderByDirectionFromBol(sortedAsc) & ", [Friendly Name] " & GetOrderByDirectionFromBol(sortedAsc) & ", [Section] " & GetOrderByDirectionFromBol(sortedAsc)
                 Case 5
-                    strSortSQL = " [Occurrance] " & GetOrderByDirectionFromBol(sortedAsc) & ", [Friendly Name] " & GetOrderByDirectionFromBol(sortedAsc) & ", [Section] " & GetOrderByDirectionFromBol(sortedAsc)
+                    strSortSQL = " [Occurrence] " & GetOrderByDirectionFromBol(sortedAsc) & ", [Friendly Name] " & GetOrderByDirectionFromBol(sortedAsc) & ", [Section] " & GetOrderByDirectionFromBol(sortedAsc)
             End Select
 
             GenerateSortSQL = strSortSQL

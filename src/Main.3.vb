@@ -48,6 +48,7 @@ Partial Public Class Main
                         ' Send command to server to handle
                         Dim strReply As String = RconClient.SendCommand(msg, False)
                         txtTelnetReceive.AppendText(vbNewLine & Replace(strReply, vbLf, vbNewLine))
+                        UpdateEmpyrionTelnetParser(strReply)
                         logAction("RCON command sent: '" & msg & "'.")
                     Catch ex As Exception
                         txtTelnetReceive.AppendText(vbNewLine & "> Error sending: RCON connection not established.")
@@ -58,6 +59,7 @@ Partial Public Class Main
                         ' Send command to server to handle
                         Dim strReply As String = RconClient.SendCommand(msg, False)
                         txtTelnetReceive.AppendText(vbNewLine & Replace(strReply, vbLf, vbNewLine))
+                        UpdateEmpyrionTelnetParser(strReply)
                         logAction("RCON command sent: '" & msg & "'.")
                     Catch ex As Exception
                         ShowTelnetConnecting()
@@ -79,6 +81,7 @@ Partial Public Class Main
                         If RconClient.IsConnected Then
                             Dim strReply As String = RconClient.SendCommand(msg, False)
                             txtTelnetReceive.AppendText(vbNewLine & Replace(strReply, vbLf, vbNewLine))
+                            UpdateEmpyrionTelnetParser(strReply)
                             logAction("RCON command sent: '" & msg & "'.")
                         Else
                             txtTelnetReceive.AppendText(vbNewLine & "> Error sending: RCON connection not established.")
@@ -351,6 +354,7 @@ Partial Public Class Main
         End If
 
         txtTelnetReceive.AppendText(e.UserState.ToString)
+        UpdateEmpyrionTelnetParser(e.UserState.ToString)
 
         TelnetCommands(e.UserState.ToString)
 
@@ -365,6 +369,16 @@ Partial Public Class Main
 
         ShowTelnetDisconnected()
 
+    End Sub
+
+    ''' <summary>
+    ''' Hands console output, line by line, to the Empyrion Server Information window while it is open.
+    ''' </summary>
+    Private Sub UpdateEmpyrionTelnetParser(ByVal strText As String)
+        If Not Application.OpenForms.OfType(Of EmpyrionTelnetParser).Any Then Exit Sub
+        For Each strLine As String In Split(Replace(strText, vbCr, ""), vbLf)
+            EmpyrionTelnetParser.UpdateServerInformation(strLine)
+        Next
     End Sub
 
     Private Sub ShowTelnetDisconnected()

@@ -1529,16 +1529,15 @@ Partial Class Main
         'butEmpyrionTelnetParser
         '
         Me.butEmpyrionTelnetParser.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.butEmpyrionTelnetParser.Location = New System.Drawing.Point(388, 340)
+        Me.butEmpyrionTelnetParser.Location = New System.Drawing.Point(415, 398)
         Me.butEmpyrionTelnetParser.Margin = New System.Windows.Forms.Padding(4)
         Me.butEmpyrionTelnetParser.Name = "butEmpyrionTelnetParser"
-        Me.butEmpyrionTelnetParser.Size = New System.Drawing.Size(19, 39)
+        Me.butEmpyrionTelnetParser.Size = New System.Drawing.Size(376, 48)
         Me.butEmpyrionTelnetParser.TabIndex = 17
         Me.butEmpyrionTelnetParser.Text = "Server Information"
         Me.ToolTip1.SetToolTip(Me.butEmpyrionTelnetParser, "This screen parses Telnet data to retrieve detailed information on the running se" &
         "rver.")
         Me.butEmpyrionTelnetParser.UseVisualStyleBackColor = True
-        Me.butEmpyrionTelnetParser.Visible = False
         '
         'stsBar
         '

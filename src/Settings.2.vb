@@ -158,7 +158,7 @@ Partial Public Class Settings
         calculateNextSheduledStuff()
     End Sub
 
-    Private Sub Settings_Load(sender As Object, e As EventArgs)
+    Private Sub Settings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         On Error Resume Next
         Label28.Text = "v" & Common.ProgVersion
 
@@ -335,9 +335,11 @@ Partial Public Class Settings
     End Sub
 
     Private Sub numMinute_KeyUp(sender As Object, e As KeyEventArgs) Handles numMinute.KeyUp, numHour.KeyUp, numBackupMinutes.KeyUp, numBackupHours.KeyUp
+        calculateNextSheduledStuff()
     End Sub
 
     Private Sub numMinute_ValueChanged(sender As Object, e As EventArgs) Handles numMinute.ValueChanged, numHour.ValueChanged, numBackupMinutes.ValueChanged, numBackupHours.ValueChanged
+        calculateNextSheduledStuff()
     End Sub
 
     ''' <summary>

@@ -104,7 +104,7 @@ Class BNDR 'response
     Public moduleDescription As String
     Public serverVersion As String
     Public gameType As UInt16
-    Public SEND_DATA As String = "BNDS" & "\x00"
+    Public SEND_DATA As String = "BNDS" & vbNullChar
 
     ''' <summary>
     ''' Each string has a one-byte length prefix, with text starting four bytes after it. For
@@ -140,7 +140,7 @@ Public Class BNER 'response
     Public port As UInt16
     Public enumType As Byte
     Public sessionName As String
-    Public SEND_DATA As String = "BNES" & "\x00\x14"
+    Public SEND_DATA As String = "BNES" & vbNullChar & Chr(&H14)
 
     Sub ParseResponse(ByVal theResponse() As Byte)
 
@@ -179,7 +179,7 @@ Class BNXR  'response
     Public xp As Integer
     Public moduleName As String
 
-    Public SEND_DATA As String = "BNXI" & "\x00\x14"
+    Public SEND_DATA As String = "BNXI" & vbNullChar & Chr(&H14)
     Sub ParseResponse(ByVal theResponse() As Byte)
 
         ' Each field at indexes 7 to 18 is a single byte, so values range from 0 to 255.

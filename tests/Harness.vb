@@ -1,0 +1,155 @@
+Imports System.Threading
+Imports System.Windows.Forms
+Imports _Game_Server_Manager.CustomConfig
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's windows on one UI thread with its own message loop, starts the stand-ins in
+''' stubs/, and writes profiles that point the program at them on 127.0.0.1.
+''' </summary>
+Public Module Harness
+    Private uiForm As Form
+    Private ReadOnly Started As New List(Of Process)
+    Private nextPort As Integer = 27300 + (Process.GetCurrentProcess().Id Mod 200) * 10
+
+    Public ReadOnly RepoRoot As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+    Public ReadOnly GameServerPath As String = StandIn("GameServer", "gameserver")
+    Public ReadOnly SteamCmdPath As String = StandIn("SteamCmd", "steamcmd")
+
+    Private Function StandIn(project As String, file As String) As String
+        Return Path.Combine(RepoRoot, "stubs", project, "bin", "Debug", "net48", file)
+    End Function
+
+    Public Function FreePort() As Integer
+        nextPort += 1
+        Return nextPort
+    End Function
+
+    ''' <summary>Runs the action on the UI thread and returns its result.</summary>
+    Public Function Ui(Of T)(work As Func(Of T)) As T
+        If uiForm Is Nothing Then
+            Dim ready As New ManualResetEvent(False)
+            Dim thread As New Thread(Sub()
+                                         uiForm = New Form With {.ShowInTaskbar = False}
+                                         Dim unused = uiForm.Handle
+                                         ready.Set()
+                                         Application.Run()
+                                     End Sub)
+            thread.SetApartmentState(ApartmentState.STA)
+            thread.IsBackground = True
+            thread.Start()
+            ready.WaitOne()
+        End If
+        Dim result As IAsyncResult = uiForm.BeginInvoke(work)
+        If Not result.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("The UI thread is blocked, as by a message box.")
+        Return CType(uiForm.EndInvoke(result), T)
+    End Function
+
+    Public Sub Ui(work As Action)
+        Ui(Function()
+               work()
+               Return True
+           End Function)
+    End Sub
+
+    ''' <summary>Waits, with the UI thread running, until the condition (read on the UI thread) holds.</summary>
+    Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
+        Dim deadline As Date = Now.AddSeconds(seconds)
+        Do
+            If Ui(condition) Then Return True
+            Thread.Sleep(200)
+        Loop While Now < deadline
+        Return False
+    End Function
+
+    ''' <summary>The program's main window, started once as the program starts it.</summary>
+    Public ReadOnly Property MainForm As _Game_Server_Manager.Main
+        Get
+            Return Ui(Function()
+                          Dim form = _Game_Server_Manager.My.MyProject.Forms.Main
+                          If Not form.Visible Then form.Show()
+                          Return form
+                      End Function)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Writes a new profile from the program's defaults with the given options, quiet ones for the
+    ''' timers unless given, makes it the current profile and loads it.
+    ''' </summary>
+    Public Function UseProfile(ParamArray options As String()) As String
+        Dim file As String = Path.Combine(Path.GetTempPath(), "gsm-test-" & Guid.NewGuid().ToString("N") & ".cfg")
+        Ui(Sub()
+               ExportSettings(file, True)
+               Dim values As New Dictionary(Of String, String) From {
+                   {"CheckStatus", "False"}, {"AutoRestart", "False"}, {"RestartEvery", "False"}, {"AutoUpdateCheck", "False"},
+                   {"TimedBackup", "False"}, {"TelnetBroadcastEnabled", "False"}, {"RestartIfNotRunning", "False"}, {"StartServerOnRun", "False"},
+                   {"TelnetAutoConnect", "False"}, {"DiscordSendLogs", "False"}, {"QueryServer", "False"}, {"GracePeriod", "1"},
+                   {"ProgramLocation", GameServerPath}}
+               For i As Integer = 0 To options.Length - 2 Step 2
+                   values(options(i)) = options(i + 1)
+               Next
+               For Each kv In values
+                   Config.SetOption(kv.Key, kv.Value)
+               Next
+               Config.Store()
+               _Game_Server_Manager.My.MySettings.Default.Profile = file
+               _Game_Server_Manager.My.MySettings.Default.Save()
+           End Sub)
+        Return file
+    End Function
+
+    ''' <summary>Game server stand-in options for a server on the given ports.</summary>
+    Public Function ServerParameters(queryPort As Integer, consolePort As Integer, Optional extra As String = "") As String
+        Return "-name Alpha -version 2.5 -maxplayers 8 -players Ann:5,Bo:3 -queryport " & queryPort & " -telnetport " & consolePort & " -telnetpassword pw -rconport " & consolePort + 1 & " -rconpassword pw " & extra
+    End Function
+
+    Public Function StartProcess(file As String, arguments As String) As Process
+        Dim info As New ProcessStartInfo(file, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim p As Process = Process.Start(info)
+        Started.Add(p)
+        Thread.Sleep(700)
+        Return p
+    End Function
+
+    Public Function StartGameServer(queryPort As Integer, consolePort As Integer, Optional extra As String = "") As Process
+        Return StartProcess(GameServerPath, ServerParameters(queryPort, consolePort, extra))
+    End Function
+
+    Public Function RunningServers() As Integer
+        Return Process.GetProcesses().Count(Function(p)
+                                                Try
+                                                    Return p.MainModule.FileName = GameServerPath
+                                                Catch ex As Exception
+                                                    Return False
+                                                End Try
+                                            End Function)
+    End Function
+
+    ''' <summary>Ends every stand-in a test started, and every game server stand-in the program started.</summary>
+    Public Sub StopStandIns()
+        For Each p As Process In Started
+            Try
+                p.Kill()
+            Catch ex As Exception
+            End Try
+        Next
+        Started.Clear()
+        For Each p As Process In Process.GetProcesses()
+            Try
+                If p.MainModule.FileName = GameServerPath OrElse p.MainModule.FileName = SteamCmdPath Then p.Kill()
+            Catch ex As Exception
+            End Try
+        Next
+    End Sub
+End Module
+
+''' <summary>Base of the tests that run the program: each ends the stand-ins it started.</summary>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        StopStandIns()
+    End Sub
+End Class
