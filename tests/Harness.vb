@@ -53,6 +53,18 @@ Public Module Harness
            End Function)
     End Sub
 
+    ''' <summary>Clicks a button as a user does: its tab page is brought to the front first.</summary>
+    Public Sub Click(button As Button)
+        Ui(Sub()
+               Dim parent As Control = button.Parent
+               Do While parent IsNot Nothing
+                   If TypeOf parent Is TabPage Then CType(parent.Parent, TabControl).SelectedTab = CType(parent, TabPage)
+                   parent = parent.Parent
+               Loop
+               button.PerformClick()
+           End Sub)
+    End Sub
+
     ''' <summary>Waits, with the UI thread running, until the condition (read on the UI thread) holds.</summary>
     Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
         Dim deadline As Date = Now.AddSeconds(seconds)
@@ -81,6 +93,9 @@ Public Module Harness
     Public Function UseProfile(ParamArray options As String()) As String
         Dim file As String = Path.Combine(Path.GetTempPath(), "gsm-test-" & Guid.NewGuid().ToString("N") & ".cfg")
         Ui(Sub()
+               For Each setting As Configuration.SettingsProperty In _Game_Server_Manager.My.MySettings.Default.Properties
+                   Dim unused = _Game_Server_Manager.My.MySettings.Default(setting.Name)
+               Next
                ExportSettings(file, True)
                Dim values As New Dictionary(Of String, String) From {
                    {"CheckStatus", "False"}, {"AutoRestart", "False"}, {"RestartEvery", "False"}, {"AutoUpdateCheck", "False"},

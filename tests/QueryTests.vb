@@ -3,23 +3,35 @@ Public Class QueryTests
 
     ''' <summary>Start Server starts the stand-in; Refresh status queries it and shows its name, version and players.</summary>
     <Theory>
-    <InlineData(0)>
-    <InlineData(1)>
-    <InlineData(2)>
-    Public Sub StartServerThenQueryShowsServerAndPlayers(queryType As Integer)
+    <InlineData(0, True)>
+    <InlineData(1, True)>
+    <InlineData(2, True)>
+    <InlineData(3, False)>
+    <InlineData(4, False)>
+    Public Sub StartServerThenQueryShowsServerAndPlayers(queryType As Integer, carriesPlayers As Boolean)
         Dim q As Integer = FreePort(), c As Integer = FreePort() : FreePort()
         UseProfile("ProgramParameters", ServerParameters(q, c), "QueryServer", "True", "DetectViaQuery", "True", "QueryIP", "127.0.0.1:" & q, "QueryType", CStr(queryType))
         Dim main = MainForm
-        Ui(Sub() main.butStart.PerformClick())
+        Click(main.butStart)
         Assert.True(WaitFor(Function() RunningServers() = 1))
         Threading.Thread.Sleep(500)
-        Ui(Sub() main.butRefreshStatus.PerformClick())
-        Assert.True(WaitFor(Function() main.lblServername.Text = "Alpha" AndAlso main.lstPlayers.Items.Count = 2))
+        Click(main.butRefreshStatus)
+        Assert.True(WaitFor(Function() main.lblServername.Text = "Alpha" AndAlso main.lblPlayersOnline.Text = "2 / 8"))
+        If Not carriesPlayers Then Return
+        Assert.True(WaitFor(Function() main.lstPlayers.Items.Count = 2))
         Ui(Sub()
-               Assert.Equal("2 / 8", main.lblPlayersOnline.Text)
                Assert.Equal("2.5", main.lblServerVersion.Text)
                Assert.Equal("Ann", main.lstPlayers.Items(0).Text)
                Assert.Equal("5", main.lstPlayers.Items(0).SubItems(2).Text)
            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub QueryWithNoServerShowsError()
+        Dim q As Integer = FreePort()
+        UseProfile("QueryServer", "True", "DetectViaQuery", "True", "QueryIP", "127.0.0.1:" & q, "QueryType", "1")
+        Dim main = MainForm
+        Click(main.butRefreshStatus)
+        Assert.True(WaitFor(Function() main.lblServername.Text = "Error retrieving server info"))
     End Sub
 End Class
