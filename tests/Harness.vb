@@ -1,6 +1,4 @@
 Imports System.Threading
-Imports System.Windows.Forms
-Imports _Game_Server_Manager.CustomConfig
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -65,6 +63,52 @@ Public Module Harness
            End Sub)
     End Sub
 
+
+    ''' <summary>Starts the action on the UI thread without waiting, for one that opens a modal window.</summary>
+    Public Sub Post(work As Action)
+        Ui(Sub() uiForm.BeginInvoke(work))
+    End Sub
+
+    ''' <summary>Waits for a message box, closes it and returns its text.</summary>
+    Public Function TakeMessageBox() As String
+        Dim text As String = Nothing
+        WaitFor(Function()
+                    For Each form As Form In Application.OpenForms
+                        If form.GetType().Name = "MessageBoxForm" Then
+                            text = CStr(form.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form))
+                            form.Close()
+                            Return True
+                        End If
+                    Next
+                    Return False
+                End Function)
+        Return text
+    End Function
+
+    ''' <summary>Starts the web stand-in on a free port; its printed lines gather in the list.</summary>
+    Public Function StartWebStandIn(lines As List(Of String)) As Integer
+        Dim port As Integer = FreePort()
+        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(RepoRoot, "stubs", "WebStandIn", "bin", "Debug", "net48", "WebStandIn.exe") & """ " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim p As New Process With {.StartInfo = info}
+        AddHandler p.OutputDataReceived, Sub(sender, e)
+                                             If e.Data IsNot Nothing Then SyncLock lines : lines.Add(e.Data) : End SyncLock
+                                         End Sub
+        p.Start()
+        p.BeginOutputReadLine()
+        Started.Add(p)
+        WaitFor(Function() lines.Count > 0)
+        Return port
+    End Function
+
+    ''' <summary>A new folder holding a copy of the game server stand-in, for jobs that write beside it.</summary>
+    Public Function GameServerCopy() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "gsm-server-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Dim copy As String = Path.Combine(folder, "gameserver")
+        File.Copy(GameServerPath, copy)
+        Process.Start("chmod", "+x """ & copy & """").WaitForExit()
+        Return copy
+    End Function
     ''' <summary>Waits, with the UI thread running, until the condition (read on the UI thread) holds.</summary>
     Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
         Dim deadline As Date = Now.AddSeconds(seconds)
@@ -132,10 +176,10 @@ Public Module Harness
         Return StartProcess(GameServerPath, ServerParameters(queryPort, consolePort, extra))
     End Function
 
-    Public Function RunningServers() As Integer
+    Public Function RunningServers(Optional file As String = Nothing) As Integer
         Return Process.GetProcesses().Count(Function(p)
                                                 Try
-                                                    Return p.MainModule.FileName = GameServerPath
+                                                    Return p.MainModule.FileName = If(file, GameServerPath)
                                                 Catch ex As Exception
                                                     Return False
                                                 End Try
@@ -153,7 +197,7 @@ Public Module Harness
         Started.Clear()
         For Each p As Process In Process.GetProcesses()
             Try
-                If p.MainModule.FileName = GameServerPath OrElse p.MainModule.FileName = SteamCmdPath Then p.Kill()
+                If Path.GetFileName(p.MainModule.FileName) = "gameserver" OrElse p.MainModule.FileName = SteamCmdPath Then p.Kill()
             Catch ex As Exception
             End Try
         Next

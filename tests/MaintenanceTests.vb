@@ -1,0 +1,77 @@
+Public Class MaintenanceTests
+    Inherits ProgramTest
+
+    Private Function Manifest(server As String) As String
+        Return Path.Combine(Path.GetDirectoryName(server), "steamapps", "appmanifest_294420.acf")
+    End Function
+
+    Private Function SteamProfile(buildId As String, ParamArray options As String()) As String
+        Dim server As String = GameServerCopy()
+        Directory.CreateDirectory(Path.GetDirectoryName(Manifest(server)))
+        File.WriteAllText(Manifest(server), """AppState""" & vbLf & "{" & vbLf & vbTab & """buildid""" & vbTab & vbTab & """" & buildId & """" & vbLf & "}" & vbLf)
+        Dim all As New List(Of String) From {"ProgramLocation", server, "ProgramParameters", "-name Updated", "AutoUpdateAppID", "294420", "AutoUpdateBranch", "public",
+            "RunBeforeStartProgram", SteamCmdPath, "RunBeforeStartCommand", "+login anonymous +force_install_dir """ & Path.GetDirectoryName(server) & """ +app_update 294420 validate +quit"}
+        all.AddRange(options)
+        UseProfile(all.ToArray())
+        Return server
+    End Function
+
+    ''' <summary>Quick Tasks "Game update check" compares the manifest's build id with steamcmd's.</summary>
+    <Fact>
+    Public Sub GameUpdateCheckTellsWhetherAnUpdateIsThere()
+        Dim server As String = SteamProfile("1000")
+        Dim main = MainForm
+        Ui(Sub() main.mnuQuickTasksIsUpdateAvailable.PerformClick())
+        Dim answer As String = TakeMessageBox()
+        Assert.Contains("A game update is available.", answer)
+        Assert.Contains("SteamCMD game version: 1001", answer)
+        File.WriteAllText(Manifest(server), File.ReadAllText(Manifest(server)).Replace("1000", "1001"))
+        Ui(Sub() main.mnuQuickTasksIsUpdateAvailable.PerformClick())
+        Assert.Contains("No game update is currently available.", TakeMessageBox())
+    End Sub
+
+    ''' <summary>The timed auto-update check finds the update, stops the server, runs steamcmd, waits for it and starts the server.</summary>
+    <Fact>
+    Public Sub AutoUpdateStopsUpdatesAndStartsServer()
+        Dim server As String = SteamProfile("1000", "AutoUpdateCheck", "True", "AutoUpdateDelay", "0", "RunBeforeStart", "True")
+        Dim running As Process = StartProcess(server, "-name Old")
+        Dim main = MainForm
+        Ui(Sub() main.dteAutoUpdate = Now)
+        Assert.True(running.WaitForExit(20000))
+        Assert.True(WaitFor(Function() File.ReadAllText(Manifest(server)).Contains("""1001""") AndAlso RunningServers(server) = 1, 30))
+        Assert.Contains("Steam update available. Current version = 1000, new version = 1001", File.ReadAllText(strLogFilePath))
+    End Sub
+
+    ''' <summary>Perform maintenance backs up, stops the server, waits DelayBeforeRestart and starts it again.</summary>
+    <Fact>
+    Public Sub PerformMaintenanceBacksUpAndRestarts()
+        Dim data As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-data-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim backups As String = Directory.CreateDirectory(data & "-backups").FullName
+        File.WriteAllText(Path.Combine(data, "world.sav"), "saved world")
+        UseProfile("ProgramParameters", "-name Maintained", "BackupFolder", data.Replace("/", "\"), "BackupDestination", backups.Replace("/", "\"), "RunBeforeStart", "False", "DelayBeforeRestart", "2")
+        Dim running As Process = StartProcess(GameServerPath, "-name Old")
+        Dim main = MainForm
+        Click(main.butPerformFullMaintenance)
+        Assert.True(running.WaitForExit(20000))
+        Assert.True(WaitFor(Function() RunningServers() = 1, 30))
+        Dim zip As String = Directory.GetFiles(backups, "*.zip", SearchOption.AllDirectories).Single()
+        Using archive As New Ionic.Zip.ZipFile(zip)
+            Assert.Contains(archive.Entries, Function(entry) entry.FileName.EndsWith("world.sav"))
+        End Using
+    End Sub
+
+    ''' <summary>Backup now zips each backup folder into the destination and says so.</summary>
+    <Fact>
+    Public Sub BackupNowZipsEachFolder()
+        Dim first As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-data-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim second As String = Directory.CreateDirectory(first & "-two").FullName
+        Dim backups As String = Directory.CreateDirectory(first & "-backups").FullName
+        File.WriteAllText(Path.Combine(first, "a.txt"), "a")
+        File.WriteAllText(Path.Combine(second, "b.txt"), "b")
+        UseProfile("BackupFolder", first.Replace("/", "\"), "BackupFolder2", second.Replace("/", "\"), "BackupDestination", backups.Replace("/", "\"))
+        Dim main = MainForm
+        Click(main.butBackupNow)
+        Assert.Equal("Backup completed successfully!", TakeMessageBox())
+        Assert.Equal(2, Directory.GetFiles(backups, "*.zip", SearchOption.AllDirectories).Length)
+    End Sub
+End Class

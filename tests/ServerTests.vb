@@ -1,0 +1,73 @@
+Public Class ServerTests
+    Inherits ProgramTest
+
+    Private Function ServerProfile(ParamArray options As String()) As Process
+        Dim q As Integer = FreePort(), c As Integer = FreePort() : FreePort()
+        Dim all As New List(Of String) From {"ProgramParameters", ServerParameters(q, c), "QueryIP", "127.0.0.1:" & q, "TelnetPort", CStr(c), "TelnetPassword", "pw", "TelnetProtocol", "0"}
+        all.AddRange(options)
+        UseProfile(all.ToArray())
+        Return StartGameServer(q, c)
+    End Function
+
+    ''' <summary>Stop Server with TelnetShutdown sends the shutdown command, and the server ends by it.</summary>
+    <Fact>
+    Public Sub StopServerSendsShutdownCommand()
+        Dim server As Process = ServerProfile("TelnetShutdown", "True", "TelnetShutdownCMD", "saveandexit", "ServerShutdownViaCommandWait", "3")
+        Dim main = MainForm
+        Click(main.butStop)
+        Assert.True(server.WaitForExit(10000))
+        Assert.Contains("Shut down by console command.", server.StandardOutput.ReadToEnd())
+    End Sub
+
+    ''' <summary>Stop Server without a shutdown command kills the server after the grace period.</summary>
+    <Fact>
+    Public Sub StopServerWithoutCommandKillsServer()
+        Dim server As Process = ServerProfile("TelnetShutdown", "False")
+        Dim main = MainForm
+        Click(main.butStop)
+        Assert.True(server.WaitForExit(10000))
+        Assert.DoesNotContain("Shut down by console command.", server.StandardOutput.ReadToEnd())
+        Assert.Equal("Offline", Ui(Function() main.lblStatus.Text))
+    End Sub
+
+    ''' <summary>With keep-alive on, a server killed from outside is started again by the status check, and the uptime counts.</summary>
+    <Fact>
+    Public Sub KeepAliveStartsKilledServerAgain()
+        Dim server As Process = ServerProfile("RestartIfNotRunning", "True", "CheckStatus", "True", "CheckStatusInterval", "1", "DetectViaQuery", "False")
+        Dim main = MainForm
+        Ui(Sub() main.AutoRestartButtonLoad())
+        Assert.True(WaitFor(Function() main.lblStatus.Text = "Online" AndAlso main.lblUpTime.Text.Contains("(")))
+        server.Kill()
+        server.WaitForExit()
+        Assert.True(WaitFor(Function() RunningServers() = 1))
+    End Sub
+
+    ''' <summary>Run without command line starts the server with no ProgramParameters.</summary>
+    <Fact>
+    Public Sub RunWithoutCommandLineStartsServerBare()
+        UseProfile("ProgramParameters", "-name Bare")
+        Dim main = MainForm
+        Ui(Sub() main.mnuQuickTasksRunNoCMD.PerformClick())
+        Assert.True(WaitFor(Function() RunningServers() = 1))
+        Dim p As Process = Process.GetProcesses().First(Function(x)
+                                                             Try
+                                                                 Return x.MainModule.FileName = GameServerPath
+                                                             Catch ex As Exception
+                                                                 Return False
+                                                             End Try
+                                                         End Function)
+        Assert.DoesNotContain("Bare", File.ReadAllText("/proc/" & p.Id & "/cmdline"))
+    End Sub
+
+    ''' <summary>Parameter set #1 replaces ProgramParameters, stores it, and restarts the server with it.</summary>
+    <Fact>
+    Public Sub ParameterSetOneRestartsWithItsParameters()
+        Dim server As Process = ServerProfile("TelnetCMDCL1CMD", "-name SetOne")
+        Dim main = MainForm
+        Ui(Sub() main.mnuQuickTasksCMD1.PerformClick())
+        Assert.True(server.HasExited)
+        Assert.True(WaitFor(Function() RunningServers() = 1))
+        Assert.Equal("-name SetOne", Config.GetOption("ProgramParameters"))
+        Assert.Contains("-name SetOne", File.ReadAllText(_Game_Server_Manager.My.MySettings.Default.Profile))
+    End Sub
+End Class
