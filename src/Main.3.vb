@@ -125,6 +125,7 @@ Partial Public Class Main
                     If CustomConfig.Config.GetOption("TelnetProtocol", 0) = 1 Then
 
                         ShowTelnetConnecting()
+                        TelnetStopCheck = False
                         'Get IP and Port
                         Dim strSplitIP() As String
                         strSplitIP = Split(Trim(CustomConfig.Config.GetOption("QueryIP", "")), ":")

@@ -8,10 +8,6 @@ Public Class ConsoleTests
         Return c
     End Function
 
-    Private Sub Expect(main As _Game_Server_Manager.Main, condition As Func(Of Boolean))
-        Assert.True(WaitFor(condition), Ui(Function() main.lblTelnetStatus.Text & ": " & main.txtTelnetReceive.Text))
-    End Sub
-
     Private Sub Send(main As _Game_Server_Manager.Main, command As String)
         Ui(Sub()
                main.txtTelnetSend.Text = command
@@ -26,12 +22,12 @@ Public Class ConsoleTests
         Dim main = MainForm
         Click(main.butClear)
         Click(main.butTelnetStart)
-        Expect(main, Function() main.txtTelnetReceive.Text.Contains("Logged in."))
+        Expect(Function() main.txtTelnetReceive.Text.Contains("Logged in."))
         Assert.Equal("Connected", Ui(Function() main.lblTelnetStatus.Text))
         Send(main, "plys")
-        Expect(main, Function() main.txtTelnetReceive.Text.Contains("Players connected (2): Ann, Bo"))
+        Expect(Function() main.txtTelnetReceive.Text.Contains("Players connected (2): Ann, Bo"))
         Click(main.butTelnetStop)
-        Expect(main, Function() main.lblTelnetStatus.Text = "Disconnected")
+        Expect(Function() main.lblTelnetStatus.Text = "Disconnected")
     End Sub
 
     ''' <summary>RCON: Connect authenticates, a command's reply is shown, and the client connects again after Disconnect.</summary>
@@ -39,26 +35,28 @@ Public Class ConsoleTests
     Public Sub RconConsoleSendsAndReconnects()
         ConsoleProfile(1)
         Dim main = MainForm
+        Click(main.butClear)
         Click(main.butTelnetStart)
-        Expect(main, Function() main.lblTelnetStatus.Text = "Connected")
+        Expect(Function() main.lblTelnetStatus.Text = "Connected")
         Send(main, "say 'hello all'")
-        Expect(main, Function() main.txtTelnetReceive.Text.Contains("Message sent: hello all"))
+        Expect(Function() main.txtTelnetReceive.Text.Contains("Message sent: hello all"))
         Click(main.butTelnetStop)
-        Expect(main, Function() main.lblTelnetStatus.Text = "Disconnected")
+        Expect(Function() main.lblTelnetStatus.Text = "Disconnected")
         Click(main.butTelnetStart)
-        Expect(main, Function() main.lblTelnetStatus.Text = "Connected")
+        Expect(Function() main.lblTelnetStatus.Text = "Connected")
         Send(main, "plys")
-        Expect(main, Function() main.txtTelnetReceive.Text.Contains("Players connected (2)"))
+        Expect(Function() main.txtTelnetReceive.Text.Contains("Players connected (2)"))
         Click(main.butTelnetStop)
-        Expect(main, Function() main.lblTelnetStatus.Text = "Disconnected")
+        Expect(Function() main.lblTelnetStatus.Text = "Disconnected")
     End Sub
 
     <Fact>
     Public Sub RconWithWrongPasswordStaysDisconnected()
         ConsoleProfile(1, "wrong")
         Dim main = MainForm
+        Click(main.butClear)
         Click(main.butTelnetStart)
-        Expect(main, Function() main.lblTelnetStatus.Text = "Disconnected")
+        Expect(Function() main.lblTelnetStatus.Text = "Disconnected")
     End Sub
 
     ''' <summary>The Empyrion Server Information window shows what the console answers.</summary>
@@ -66,17 +64,18 @@ Public Class ConsoleTests
     Public Sub EmpyrionWindowShowsConsoleAnswers()
         ConsoleProfile(0)
         Dim main = MainForm
+        Click(main.butClear)
         Click(main.butTelnetStart)
-        Expect(main, Function() main.txtTelnetReceive.Text.Contains("Logged in."))
+        Expect(Function() main.txtTelnetReceive.Text.Contains("Logged in."))
         Click(main.butEmpyrionTelnetParser)
         Dim parser = Ui(Function() _Game_Server_Manager.My.MyProject.Forms.EmpyrionTelnetParser)
-        Assert.True(WaitFor(Function() parser.lblName.Text = "Alpha" AndAlso parser.lblPlayers.Text = "2" AndAlso parser.txtPlayers.Text.Contains("Ann, Bo")))
+        Expect(Function() parser.lblName.Text = "Alpha" AndAlso parser.lblPlayers.Text = "2" AndAlso parser.txtPlayers.Text.Contains("Ann, Bo"))
         Ui(Sub()
                Assert.Equal("2.5", parser.lblVersion.Text)
                Assert.Equal("Survival", parser.lblMode.Text)
                parser.Close()
            End Sub)
         Click(main.butTelnetStop)
-        Expect(main, Function() main.lblTelnetStatus.Text = "Disconnected")
+        Expect(Function() main.lblTelnetStatus.Text = "Disconnected")
     End Sub
 End Class

@@ -85,18 +85,10 @@ Public Module Harness
         Return text
     End Function
 
-    ''' <summary>Starts the web stand-in on a free port; its printed lines gather in the list.</summary>
-    Public Function StartWebStandIn(lines As List(Of String)) As Integer
+    ''' <summary>Starts the web stand-in on a free port.</summary>
+    Public Function StartWebStandIn(ByRef standIn As Process) As Integer
         Dim port As Integer = FreePort()
-        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(RepoRoot, "stubs", "WebStandIn", "bin", "Debug", "net48", "WebStandIn.exe") & """ " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Dim p As New Process With {.StartInfo = info}
-        AddHandler p.OutputDataReceived, Sub(sender, e)
-                                             If e.Data IsNot Nothing Then SyncLock lines : lines.Add(e.Data) : End SyncLock
-                                         End Sub
-        p.Start()
-        p.BeginOutputReadLine()
-        Started.Add(p)
-        WaitFor(Function() lines.Count > 0)
+        standIn = StartProcess("mono", """" & Path.Combine(RepoRoot, "stubs", "WebStandIn", "bin", "Debug", "net48", "WebStandIn.exe") & """ " & port)
         Return port
     End Function
 
@@ -118,6 +110,18 @@ Public Module Harness
         Loop While Now < deadline
         Return False
     End Function
+
+    ''' <summary>Waits for the condition; on failure the message shows the main window's state and the log's last lines.</summary>
+    Public Sub Expect(condition As Func(Of Boolean), Optional seconds As Integer = 20)
+        If WaitFor(condition, seconds) Then Return
+        Dim state As String = Ui(Function()
+                                     Dim main = _Game_Server_Manager.My.MyProject.Forms.m_Main
+                                     If main Is Nothing Then Return ""
+                                     Return main.lblStatus.Text & " | " & main.lblServername.Text & " | " & main.lblTelnetStatus.Text & " busy=" & main.bgwTelnet.IsBusy & " | " & Right(main.txtTelnetReceive.Text, 300)
+                                 End Function)
+        Dim log As String = If(File.Exists(strLogFilePath), String.Join(" / ", File.ReadAllLines(strLogFilePath).Reverse().Take(6).Reverse()), "")
+        Assert.True(False, (state & " || " & log).Replace(vbCr, " ").Replace(vbLf, " "))
+    End Sub
 
     ''' <summary>The program's main window, started once as the program starts it.</summary>
     Public ReadOnly Property MainForm As _Game_Server_Manager.Main
@@ -164,12 +168,28 @@ Public Module Harness
         Return "-name Alpha -version 2.5 -maxplayers 8 -players Ann:5,Bo:3 -queryport " & queryPort & " -telnetport " & consolePort & " -telnetpassword pw -rconport " & consolePort + 1 & " -rconpassword pw " & extra
     End Function
 
+    Private ReadOnly Outputs As New Dictionary(Of Process, List(Of String))
+
+    ''' <summary>Starts a stand-in; what it prints gathers for OutputOf.</summary>
     Public Function StartProcess(file As String, arguments As String) As Process
         Dim info As New ProcessStartInfo(file, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Dim p As Process = Process.Start(info)
+        Dim p As New Process With {.StartInfo = info}
+        Dim lines As New List(Of String)
+        Outputs(p) = lines
+        AddHandler p.OutputDataReceived, Sub(sender, e)
+                                             If e.Data IsNot Nothing Then SyncLock lines : lines.Add(e.Data) : End SyncLock
+                                         End Sub
+        p.Start()
+        p.BeginOutputReadLine()
         Started.Add(p)
-        Thread.Sleep(700)
+        WaitFor(Function() lines.Count > 0)
         Return p
+    End Function
+
+    Public Function OutputOf(p As Process) As String
+        SyncLock Outputs(p)
+            Return String.Join(vbLf, Outputs(p))
+        End SyncLock
     End Function
 
     Public Function StartGameServer(queryPort As Integer, consolePort As Integer, Optional extra As String = "") As Process
@@ -208,7 +228,12 @@ End Module
 Public MustInherit Class ProgramTest
     Implements IDisposable
 
+    ''' <summary>Ends the stand-ins, then waits until the main window's workers are idle and its trigger files are read.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         StopStandIns()
+        Dim main = Ui(Function() _Game_Server_Manager.My.MyProject.Forms.m_Main)
+        If main Is Nothing Then Return
+        WaitFor(Function() Not (main.bgwTelnet.IsBusy OrElse main.bgwBackup.IsBusy OrElse main.bgwGetServerInfo.IsBusy OrElse main.bgwPerformMaintenance.IsBusy OrElse main.bgwRunBeforeStartCheck.IsBusy) AndAlso
+                            {"update", "backup", "start", "stop", "restart", "parm1", "parm2", "telnetsend", "profileswitch"}.All(Function(name) Not File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name & ".txt"))), 30)
     End Sub
 End Class

@@ -38,7 +38,7 @@ Public Class MaintenanceTests
         Dim main = MainForm
         Ui(Sub() main.dteAutoUpdate = Now)
         Assert.True(running.WaitForExit(20000))
-        Assert.True(WaitFor(Function() File.ReadAllText(Manifest(server)).Contains("""1001""") AndAlso RunningServers(server) = 1, 30))
+        Expect(Function() File.ReadAllText(Manifest(server)).Contains("""1001""") AndAlso RunningServers(server) = 1, 30)
         Assert.Contains("Steam update available. Current version = 1000, new version = 1001", File.ReadAllText(strLogFilePath))
     End Sub
 
@@ -53,7 +53,7 @@ Public Class MaintenanceTests
         Dim main = MainForm
         Click(main.butPerformFullMaintenance)
         Assert.True(running.WaitForExit(20000))
-        Assert.True(WaitFor(Function() RunningServers() = 1, 30))
+        Expect(Function() RunningServers() = 1, 30)
         Dim zip As String = Directory.GetFiles(backups, "*.zip", SearchOption.AllDirectories).Single()
         Using archive As New Ionic.Zip.ZipFile(zip)
             Assert.Contains(archive.Entries, Function(entry) entry.FileName.EndsWith("world.sav"))

@@ -13,12 +13,12 @@ Public Class QueryTests
         UseProfile("ProgramParameters", ServerParameters(q, c), "QueryServer", "True", "DetectViaQuery", "True", "QueryIP", "127.0.0.1:" & q, "QueryType", CStr(queryType))
         Dim main = MainForm
         Click(main.butStart)
-        Assert.True(WaitFor(Function() RunningServers() = 1))
+        Expect(Function() RunningServers() = 1)
         Threading.Thread.Sleep(500)
         Click(main.butRefreshStatus)
-        Assert.True(WaitFor(Function() main.lblServername.Text = "Alpha" AndAlso main.lblPlayersOnline.Text = "2 / 8"))
+        Expect(Function() main.lblServername.Text = "Alpha" AndAlso main.lblPlayersOnline.Text = "2 / 8")
         If Not carriesPlayers Then Return
-        Assert.True(WaitFor(Function() main.lstPlayers.Items.Count = 2))
+        Expect(Function() main.lstPlayers.Items.Count = 2)
         Ui(Sub()
                Assert.Equal("2.5", main.lblServerVersion.Text)
                Assert.Equal("Ann", main.lstPlayers.Items(0).Text)
@@ -32,6 +32,6 @@ Public Class QueryTests
         UseProfile("QueryServer", "True", "DetectViaQuery", "True", "QueryIP", "127.0.0.1:" & q, "QueryType", "1")
         Dim main = MainForm
         Click(main.butRefreshStatus)
-        Assert.True(WaitFor(Function() main.lblServername.Text = "Error retrieving server info"))
+        Expect(Function() main.lblServername.Text = "Error retrieving server info")
     End Sub
 End Class

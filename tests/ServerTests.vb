@@ -16,7 +16,7 @@ Public Class ServerTests
         Dim main = MainForm
         Click(main.butStop)
         Assert.True(server.WaitForExit(10000))
-        Assert.Contains("Shut down by console command.", server.StandardOutput.ReadToEnd())
+        Expect(Function() OutputOf(server).Contains("Shut down by console command."))
     End Sub
 
     ''' <summary>Stop Server without a shutdown command kills the server after the grace period.</summary>
@@ -26,7 +26,7 @@ Public Class ServerTests
         Dim main = MainForm
         Click(main.butStop)
         Assert.True(server.WaitForExit(10000))
-        Assert.DoesNotContain("Shut down by console command.", server.StandardOutput.ReadToEnd())
+        Assert.DoesNotContain("Shut down by console command.", OutputOf(server))
         Assert.Equal("Offline", Ui(Function() main.lblStatus.Text))
     End Sub
 
@@ -36,10 +36,10 @@ Public Class ServerTests
         Dim server As Process = ServerProfile("RestartIfNotRunning", "True", "CheckStatus", "True", "CheckStatusInterval", "1", "DetectViaQuery", "False")
         Dim main = MainForm
         Ui(Sub() main.AutoRestartButtonLoad())
-        Assert.True(WaitFor(Function() main.lblStatus.Text = "Online" AndAlso main.lblUpTime.Text.Contains("(")))
+        Expect(Function() main.lblStatus.Text = "Online" AndAlso main.lblUpTime.Text.Contains("("))
         server.Kill()
         server.WaitForExit()
-        Assert.True(WaitFor(Function() RunningServers() = 1))
+        Expect(Function() RunningServers() = 1)
     End Sub
 
     ''' <summary>Run without command line starts the server with no ProgramParameters.</summary>
@@ -48,7 +48,7 @@ Public Class ServerTests
         UseProfile("ProgramParameters", "-name Bare")
         Dim main = MainForm
         Ui(Sub() main.mnuQuickTasksRunNoCMD.PerformClick())
-        Assert.True(WaitFor(Function() RunningServers() = 1))
+        Expect(Function() RunningServers() = 1)
         Dim p As Process = Process.GetProcesses().First(Function(x)
                                                              Try
                                                                  Return x.MainModule.FileName = GameServerPath
@@ -66,7 +66,7 @@ Public Class ServerTests
         Dim main = MainForm
         Ui(Sub() main.mnuQuickTasksCMD1.PerformClick())
         Assert.True(server.HasExited)
-        Assert.True(WaitFor(Function() RunningServers() = 1))
+        Expect(Function() RunningServers() = 1)
         Assert.Equal("-name SetOne", Config.GetOption("ProgramParameters"))
         Assert.Contains("-name SetOne", File.ReadAllText(_Game_Server_Manager.My.MySettings.Default.Profile))
     End Sub
