@@ -8,6 +8,7 @@ Imports System.Threading
 ''' </summary>
 Public Module Harness
     Private uiForm As Form
+    Private settingsCleared As Boolean = False
     Private ReadOnly Started As New List(Of Process)
     Private nextPort As Integer = 27300 + (Process.GetCurrentProcess().Id Mod 200) * 10
 
@@ -51,15 +52,15 @@ Public Module Harness
            End Function)
     End Sub
 
-    ''' <summary>Clicks a button as a user does: its tab page is brought to the front first.</summary>
-    Public Sub Click(button As Button)
+    ''' <summary>Clicks a button as a user does: its tab page is brought to the front first. Without wait, for a button that opens a modal window.</summary>
+    Public Sub Click(button As Button, Optional wait As Boolean = True)
         Ui(Sub()
                Dim parent As Control = button.Parent
                Do While parent IsNot Nothing
                    If TypeOf parent Is TabPage Then CType(parent.Parent, TabControl).SelectedTab = CType(parent, TabPage)
                    parent = parent.Parent
                Loop
-               button.PerformClick()
+               If wait Then button.PerformClick() Else uiForm.BeginInvoke(New Action(AddressOf button.PerformClick))
            End Sub)
     End Sub
 
@@ -116,8 +117,9 @@ Public Module Harness
         If WaitFor(condition, seconds) Then Return
         Dim state As String = Ui(Function()
                                      Dim main = _Game_Server_Manager.My.MyProject.Forms.m_Main
-                                     If main Is Nothing Then Return ""
-                                     Return main.lblStatus.Text & " | " & main.lblServername.Text & " | " & main.lblTelnetStatus.Text & " busy=" & main.bgwTelnet.IsBusy & " | " & Right(main.txtTelnetReceive.Text, 300)
+                                     Dim forms As String = String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name & ":" & f.Text))
+                                     If main Is Nothing Then Return forms
+                                     Return forms & " | " & main.lblStatus.Text & " | " & main.lblServername.Text & " | " & main.lblTelnetStatus.Text & " busy=" & main.bgwTelnet.IsBusy & " | " & Right(main.txtTelnetReceive.Text, 300)
                                  End Function)
         Dim log As String = If(File.Exists(strLogFilePath), String.Join(" / ", File.ReadAllLines(strLogFilePath).Reverse().Take(6).Reverse()), "")
         Assert.True(False, (state & " || " & log).Replace(vbCr, " ").Replace(vbLf, " "))
@@ -141,6 +143,13 @@ Public Module Harness
     Public Function UseProfile(ParamArray options As String()) As String
         Dim file As String = Path.Combine(Path.GetTempPath(), "gsm-test-" & Guid.NewGuid().ToString("N") & ".cfg")
         Ui(Sub()
+               If Not settingsCleared Then
+                   ' Settings saved by an earlier run would carry over; start from the program's defaults.
+                   Dim userConfig As String = Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath
+                   If IO.File.Exists(userConfig) Then IO.File.Delete(userConfig)
+                   _Game_Server_Manager.My.MySettings.Default.Reload()
+                   settingsCleared = True
+               End If
                For Each setting As Configuration.SettingsProperty In _Game_Server_Manager.My.MySettings.Default.Properties
                    Dim unused = _Game_Server_Manager.My.MySettings.Default(setting.Name)
                Next

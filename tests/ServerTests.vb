@@ -70,4 +70,14 @@ Public Class ServerTests
         Assert.Equal("-name SetOne", Config.GetOption("ProgramParameters"))
         Assert.Contains("-name SetOne", File.ReadAllText(_Game_Server_Manager.My.MySettings.Default.Profile))
     End Sub
+
+    ''' <summary>Quick Tasks Restart stops the server and starts it again.</summary>
+    <Fact>
+    Public Sub QuickTasksRestartStartsServerAgain()
+        Dim server As Process = ServerProfile("TelnetShutdown", "False")
+        Dim main = MainForm
+        Ui(Sub() main.mnuQuickTasksRestart.PerformClick())
+        Assert.True(server.HasExited)
+        Expect(Function() RunningServers() = 1)
+    End Sub
 End Class

@@ -1,0 +1,154 @@
+Public Class ToolsTests
+    Inherits ProgramTest
+
+    Private Function Form(Of T As Form)(make As Func(Of T)) As T
+        Return Ui(Function()
+                      Dim f As T = make()
+                      f.Show()
+                      Return f
+                  End Function)
+    End Function
+
+    ''' <summary>The INI parser reads a folder and sorts every column both ways, Occurrence too.</summary>
+    <Fact>
+    Public Sub IniParserSortsEveryColumn()
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-ini-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim ini As String = Path.Combine(folder, "Game.ini")
+        File.WriteAllText(ini, "[Server]" & vbCrLf & "Mod=alpha" & vbCrLf & "Mod=beta" & vbCrLf & "Name=Alpha" & vbCrLf)
+        UseProfile("ServerSettingsFile", ini, "ProgramLocation", Path.Combine(folder, "gameserver"))
+        Dim main = MainForm
+        Ui(Sub() main.iniParserGenericMode = True)
+        Dim parser = Form(Function() _Game_Server_Manager.My.MyProject.Forms.GRAVINIParser)
+        ' The filename filter starts as the folder with a trailing backslash, which no path here holds.
+        Ui(Sub() parser.txtFilterFilename.Text = "Game.ini")
+        Expect(Function() parser.lstINI.Items.Count = 3)
+        For column As Integer = 0 To parser.lstINI.Columns.Count - 1
+            Dim index As Integer = column
+            Ui(Sub() parser.lstINI.GetType().GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(parser.lstINI, {New ColumnClickEventArgs(index)}))
+            Ui(Sub() parser.lstINI.GetType().GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(parser.lstINI, {New ColumnClickEventArgs(index)}))
+            Assert.Equal(3, Ui(Function() parser.lstINI.Items.Count))
+        Next
+        Assert.Equal("2", Ui(Function() parser.lstINI.Items(0).SubItems(5).Text))
+        Ui(Sub() parser.Close())
+    End Sub
+
+    ''' <summary>The GRAV command line generator reads ProgramParameters into its controls, rebuilds the line as they change, and Set stores it.</summary>
+    <Fact>
+    Public Sub GravCommandLineReadsRebuildsAndSets()
+        UseProfile("ProgramParameters", "brokerstart?steamsockets?Port=7777?PeerPort=7778?QueryPort=27015?MaxPlayers=32?ServerName=""Alpha""?allowpvp=1?DoBaseDecay=0 -seekfreeloadingserver")
+        Dim generator = Form(Function() _Game_Server_Manager.My.MyProject.Forms.GravCommandLine)
+        Ui(Sub()
+               Assert.Equal(7777D, generator.numPort.Value)
+               Assert.Equal("Alpha", generator.txtServerName.Text)
+               Assert.True(generator.chkPVP.Checked)
+               generator.numMaxPlayers.Value = 40
+               Assert.Contains("?MaxPlayers=40?", generator.txtCommandLine.Text)
+           End Sub)
+        Post(Sub() generator.butSet.PerformClick())
+        TakeMessageBox()
+        Assert.Equal(Ui(Function() generator.txtCommandLine.Text), Config.GetOption("ProgramParameters"))
+        Ui(Sub() generator.Close())
+    End Sub
+
+    ''' <summary>The NWN command line generator does the same for Neverwinter Nights options.</summary>
+    <Fact>
+    Public Sub NwnCommandLineReadsAndRebuilds()
+        UseProfile("ProgramParameters", "-servername ""Alpha"" -port 5121 -maxclients 12 -minlevel 1 -maxlevel 20")
+        Dim generator = Form(Function() _Game_Server_Manager.My.MyProject.Forms.NWNCommandLine)
+        Ui(Sub()
+               Assert.Equal("Alpha", generator.txtServerName.Text)
+               Assert.Equal(12D, generator.numMaxPlayers.Value)
+               generator.numPort.Value = 5122
+               Assert.Contains("-port 5122", generator.txtCommandLine.Text)
+               Assert.Contains("-maxclients 12", generator.txtCommandLine.Text)
+               generator.Close()
+           End Sub)
+    End Sub
+
+    ''' <summary>A server window for a local server ends that server when it closes, and keeps its place and size.</summary>
+    <Fact>
+    Public Sub ServerWindowKillsItsServerOnClose()
+        UseProfile()
+        Dim running As Process = StartProcess(GameServerPath, "-name Windowed")
+        Dim window = Form(Function() New ServerWindow(New Server(True) With {._FilePath = GameServerPath}))
+        Ui(Sub()
+               window.Left = 123
+               window.Close()
+           End Sub)
+        Assert.True(running.WaitForExit(10000))
+        Assert.Equal(123, _Game_Server_Manager.My.MySettings.Default.Main_Left)
+    End Sub
+
+    ''' <summary>Settings shows the profile's values; Save &amp; Close stores a change, Close keeps the old one; the next restart label follows the boxes.</summary>
+    <Fact>
+    Public Sub SettingsLoadsSavesAndCloses()
+        Dim profile As String = UseProfile("ProgramParameters", "-name Before", "AutoRestart", "True", "RestartHours", "4", "RestartMinutes", "30")
+        Dim main = MainForm
+        Dim settings = Form(Function() _Game_Server_Manager.My.MyProject.Forms.Settings)
+        Expect(Function() settings.Visible AndAlso settings.txtParameters.Text = "-name Before")
+        Ui(Sub()
+               settings.numMinute.Value = 45
+               Assert.Contains(":45", settings.lblNextRestart.Text)
+               settings.txtParameters.Text = "-name After"
+               settings.butClose.PerformClick()
+           End Sub)
+        Assert.Equal("-name Before", Config.GetOption("ProgramParameters"))
+        settings = Form(Function() _Game_Server_Manager.My.MyProject.Forms.Settings)
+        Expect(Function() settings.Visible AndAlso settings.txtParameters.Text = "-name Before")
+        Ui(Sub()
+               settings.txtParameters.Text = "-name After"
+               settings.butOK.PerformClick()
+           End Sub)
+        Expect(Function() Not settings.Visible)
+        Assert.Contains("-name After", File.ReadAllText(profile))
+    End Sub
+
+    ''' <summary>With SaveChartPics, each query and performance reading writes the chart images; Clear Graph History empties the charts.</summary>
+    <Fact>
+    Public Sub ChartsAreSavedAndCleared()
+        Dim q As Integer = FreePort(), c As Integer = FreePort() : FreePort()
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-charts-" & Guid.NewGuid().ToString("N"))).FullName
+        UseProfile("QueryIP", "127.0.0.1:" & q, "QueryType", "1", "QueryServer", "True", "DetectViaQuery", "True", "SaveChartPics", "True",
+                   "PlayerChartFilename", Path.Combine(folder, "players.jpg"), "CPUChartFilename", Path.Combine(folder, "cpu.jpg"), "NICChartFilename", Path.Combine(folder, "nic.jpg"))
+        StartGameServer(q, c)
+        Dim main = MainForm
+        Click(main.butRefreshStatus)
+        Expect(Function() {"players.jpg", "cpu.jpg", "nic.jpg"}.All(Function(name) File.Exists(Path.Combine(folder, name))))
+        Using image As Image = Image.FromFile(Path.Combine(folder, "players.jpg"))
+            Assert.True(image.Width > 100)
+        End Using
+        Post(Sub() main.ClearChartData())
+        Assert.Equal("Graph history cleared successfully.", TakeMessageBox())
+    End Sub
+
+    ''' <summary>A bar with MaxValue at or below 0 scales to the highest value in its history; BarAvgSize averages the last values.</summary>
+    <Fact>
+    Public Sub ProgressBarScalesToPeakAndAverages()
+        Dim bar As New JProgressBar With {.MaxValue = -1, .HistoryDataSize = 3, .BarAvgSize = 2}
+        bar.BarValue = 10
+        bar.BarValue = 40
+        Assert.Equal(40D, bar.ScaleMaximum)
+        Assert.Equal(25D, bar.DisplayValue)
+        bar.BarValue = 20
+        bar.BarValue = 5
+        bar.BarValue = 6
+        Assert.Equal(20D, bar.ScaleMaximum)
+        bar.MaxValue = 100
+        Assert.Equal(100D, bar.ScaleMaximum)
+    End Sub
+
+    ''' <summary>With no profile yet, the first start writes Profiles/Default Profile.cfg from the program's defaults and loads it.</summary>
+    <Fact>
+    Public Sub FirstStartWritesDefaultProfile()
+        UseProfile()
+        Dim defaultProfile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Profiles", "Default Profile.cfg")
+        If File.Exists(defaultProfile) Then File.Delete(defaultProfile)
+        Ui(Sub()
+               _Game_Server_Manager.My.MySettings.Default.Profile = ""
+               OpenSettings()
+           End Sub)
+        Assert.True(File.Exists(defaultProfile))
+        Assert.Equal(defaultProfile.Replace("/", ""), _Game_Server_Manager.My.MySettings.Default.Profile.Replace("/", "").Replace("\", ""))
+        Assert.Equal(_Game_Server_Manager.My.MySettings.Default.CheckStatusInterval.ToString(), Config.GetOption("CheckStatusInterval"))
+    End Sub
+End Class
