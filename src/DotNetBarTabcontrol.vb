@@ -23,7 +23,7 @@ Public Class DotNetBarTabcontrol
             End If
             Dim rectText As New Rectangle(rectTab.Left + 10, rectTab.Top, rectTab.Width - 12, rectTab.Height)
             Dim fntTab As Font = If(i = SelectedIndex, New Font(Font, FontStyle.Bold), Font)
-            TextRenderer.DrawText(g, TabPages(i).Text, fntTab, rectText, SystemColors.ControlText, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+            TextRenderer.DrawText(g, TabPages(i).Text, fntTab, rectText, SystemColors.ControlText, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or TextFormatFlags.NoPrefix)
             If fntTab IsNot Font Then fntTab.Dispose()
         Next
         If SelectedTab IsNot Nothing Then

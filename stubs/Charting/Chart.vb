@@ -198,7 +198,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             If Not Double.IsNaN(area.AxisX.Minimum) Then xMin = area.AxisX.Minimum
             If yMax <= yMin Then yMax = yMin + 1
             If xMin > xMax Then xMin = 0 : xMax = 1
-            If xMax = xMin Then xMax = xMin + 1
+            If xMax = xMin Then xMax = xMin + If(Series.Count > 0 AndAlso Series(0).XValueType = ChartValueType.DateTime, 1 / 1440.0, 1)
 
             Dim toScreen = Function(x As Double, y As Double) New PointF(CSng(plot.X + (x - xMin) / (xMax - xMin) * plot.Width), CSng(plot.Bottom - (y - yMin) / (yMax - yMin) * plot.Height))
 
