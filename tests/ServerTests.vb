@@ -80,4 +80,19 @@ Public Class ServerTests
         Assert.True(server.HasExited)
         Expect(Function() RunningServers() = 1)
     End Sub
+
+    ''' <summary>RestartEvery: the one-minute warning goes to Discord, then the server is stopped and, after DelayBeforeRestart, started again.</summary>
+    <Fact>
+    Public Sub TimedRestartWarnsThenRestarts()
+        Dim web As Process = Nothing
+        Dim port As Integer = StartWebStandIn(web)
+        Dim server As Process = ServerProfile("TelnetShutdown", "False", "RestartEvery", "True", "DelayBeforeRestart", "2", "Telnet1Min", "Restart in one minute",
+                                              "DiscordNotifyRestartCommands", "True", "DiscordWebhookURL", "http://127.0.0.1:" & port & "/hook")
+        Dim main = MainForm
+        Ui(Sub() main.dteNextRestart = Now.AddSeconds(62))
+        Expect(Function() OutputOf(web).Contains("Webhook /hook: Restart in one minute"), 10)
+        Assert.False(server.HasExited)
+        Assert.True(server.WaitForExit(80000))
+        Expect(Function() RunningServers() = 1)
+    End Sub
 End Class

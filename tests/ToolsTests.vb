@@ -151,4 +151,17 @@ Public Class ToolsTests
         Assert.Equal(defaultProfile.Replace("/", ""), _Game_Server_Manager.My.MySettings.Default.Profile.Replace("/", "").Replace("\", ""))
         Assert.Equal(_Game_Server_Manager.My.MySettings.Default.CheckStatusInterval.ToString(), Config.GetOption("CheckStatusInterval"))
     End Sub
+
+    ''' <summary>Moving or sizing the main window stores its place and size in the profile.</summary>
+    <Fact>
+    Public Sub MainWindowPlaceAndSizeAreStored()
+        Dim profile As String = UseProfile()
+        Dim main = MainForm
+        Ui(Sub()
+               main.Width = 901
+               main.Left = 37
+           End Sub)
+        Assert.Equal("901", Config.GetOption("Main_Width"))
+        Assert.Contains("<OptionValue>37</OptionValue>", File.ReadAllText(profile))
+    End Sub
 End Class
