@@ -134,4 +134,35 @@ Public Class AutomationTests
         Click(main.butRefreshStatus)
         Expect(Function() File.Exists(output) AndAlso File.ReadAllText(output) = "Alpha Online: 2/8 Ann (5), Bo (3)")
     End Sub
+
+    ''' <summary>backup.txt backs up; restart.txt restarts the server; parm2.txt restarts it with parameter set #2.</summary>
+    <Fact>
+    Public Sub RemoteBackupRestartAndParameterFiles()
+        Dim data As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-data-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim backups As String = Directory.CreateDirectory(data & "-backups").FullName
+        File.WriteAllText(Path.Combine(data, "a.txt"), "a")
+        Dim server As Process = Nothing
+        ServerProfile(server, False, "BackupFolder", data.Replace("/", "\"), "BackupDestination", backups.Replace("/", "\"), "TelnetCMDCL2CMD", "-name SetTwo")
+        Dim main = MainForm
+        Trigger("backup.txt")
+        Expect(Function() Directory.GetFiles(backups, "*.zip").Length = 1)
+        Trigger("restart.txt")
+        Assert.True(server.WaitForExit(15000))
+        Expect(Function() RunningServers() = 1)
+        Trigger("parm2.txt")
+        Expect(Function() Config.GetOption("ProgramParameters") = "-name SetTwo" AndAlso RunningServers() = 1)
+    End Sub
+
+    ''' <summary>PuTTY is started with -telnet, the QueryIP host and the TelnetPort.</summary>
+    <Fact>
+    Public Sub PuttyButtonStartsPuttyWithTheConsoleAddress()
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-putty-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim putty As String = Path.Combine(folder, "putty")
+        File.WriteAllText(putty, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & folder & "/args""" & vbLf)
+        Process.Start("chmod", "+x """ & putty & """").WaitForExit()
+        UseProfile("PuttyLocation", putty, "QueryIP", "127.0.0.1:27015", "TelnetPort", "27016")
+        Dim main = MainForm
+        Click(main.butPutty)
+        Expect(Function() File.Exists(Path.Combine(folder, "args")) AndAlso File.ReadAllText(Path.Combine(folder, "args")).Trim() = "-telnet 127.0.0.1 27016")
+    End Sub
 End Class

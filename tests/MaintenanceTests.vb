@@ -74,4 +74,13 @@ Public Class MaintenanceTests
         Assert.Equal("Backup completed successfully!", TakeMessageBox())
         Assert.Equal(2, Directory.GetFiles(backups, "*.zip", SearchOption.AllDirectories).Length)
     End Sub
+
+    ''' <summary>Quick Tasks "Run maintenance program" runs RunBeforeStartProgram with RunBeforeStartCommand.</summary>
+    <Fact>
+    Public Sub RunMaintenanceProgramRunsSteamCmd()
+        Dim server As String = SteamProfile("1000")
+        Dim main = MainForm
+        Ui(Sub() main.mnuQuickTasksRunMaintenance.PerformClick())
+        Expect(Function() File.ReadAllText(Manifest(server)).Contains("""1001"""))
+    End Sub
 End Class
