@@ -95,4 +95,24 @@ Public Class ServerTests
         Assert.True(server.WaitForExit(80000))
         Expect(Function() RunningServers() = 1)
     End Sub
+
+    ''' <summary>Daily schedules: the timed backup runs at its hour and minute, and the server restarts at its own after the one-minute warning.</summary>
+    <Fact>
+    Public Sub DailyRestartAndBackupRunAtTheirTime()
+        Dim web As Process = Nothing
+        Dim port As Integer = StartWebStandIn(web)
+        Dim data As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-data-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim backups As String = Directory.CreateDirectory(data & "-backups").FullName
+        File.WriteAllText(Path.Combine(data, "a.txt"), "a")
+        Dim at As Date = Now.AddSeconds(65)
+        at = New Date(at.Year, at.Month, at.Day, at.Hour, at.Minute, 0).AddMinutes(1)
+        Dim server As Process = ServerProfile("TelnetShutdown", "False", "AutoRestart", "True", "RestartHours", CStr(at.Hour), "RestartMinutes", CStr(at.Minute), "DelayBeforeRestart", "2",
+                                              "Telnet1Min", "Daily restart in one minute", "DiscordNotifyRestartCommands", "True", "DiscordWebhookURL", "http://127.0.0.1:" & port & "/hook",
+                                              "TimedBackup", "True", "BackupHours", CStr(at.AddMinutes(-1).Hour), "BackupMinutes", CStr(at.AddMinutes(-1).Minute), "BackupFolder", data.Replace("/", "\"), "BackupDestination", backups.Replace("/", "\"))
+        Dim main = MainForm
+        Expect(Function() OutputOf(web).Contains("Webhook /hook: Daily restart in one minute") AndAlso Directory.GetFiles(backups, "*.zip").Length = 1, 130)
+        Assert.False(server.HasExited)
+        Assert.True(server.WaitForExit(70000))
+        Expect(Function() RunningServers() = 1)
+    End Sub
 End Class
