@@ -135,14 +135,14 @@ Public Class AutomationTests
         Expect(Function() File.Exists(output) AndAlso File.ReadAllText(output) = "Alpha Online: 2/8 Ann (5), Bo (3)")
     End Sub
 
-    ''' <summary>backup.txt backs up; restart.txt restarts the server; parm2.txt restarts it with parameter set #2.</summary>
+    ''' <summary>backup.txt backs up; restart.txt restarts the server; parm2.txt restarts it with parameter set #2; update.txt runs maintenance.</summary>
     <Fact>
     Public Sub RemoteBackupRestartAndParameterFiles()
         Dim data As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-data-" & Guid.NewGuid().ToString("N"))).FullName
         Dim backups As String = Directory.CreateDirectory(data & "-backups").FullName
         File.WriteAllText(Path.Combine(data, "a.txt"), "a")
         Dim server As Process = Nothing
-        ServerProfile(server, False, "BackupFolder", data.Replace("/", "\"), "BackupDestination", backups.Replace("/", "\"), "TelnetCMDCL2CMD", "-name SetTwo")
+        ServerProfile(server, False, "BackupFolder", data.Replace("/", "\"), "BackupDestination", backups.Replace("/", "\"), "TelnetCMDCL2CMD", "-name SetTwo", "DelayBeforeRestart", "2")
         Dim main = MainForm
         Trigger("backup.txt")
         Expect(Function() Directory.GetFiles(backups, "*.zip").Length = 1)
@@ -151,6 +151,9 @@ Public Class AutomationTests
         Expect(Function() RunningServers() = 1)
         Trigger("parm2.txt")
         Expect(Function() Config.GetOption("ProgramParameters") = "-name SetTwo" AndAlso RunningServers() = 1)
+        Trigger("update.txt")
+        Expect(Function() Directory.GetFiles(backups, "*.zip").Length = 2 AndAlso File.ReadAllText(strLogFilePath).Contains("Remote command: update"))
+        Expect(Function() Not main.bgwPerformMaintenance.IsBusy AndAlso Not main.bolDelayBeforeRestartInProgress AndAlso RunningServers() = 1)
     End Sub
 
     ''' <summary>PuTTY is started with -telnet, the QueryIP host and the TelnetPort.</summary>
