@@ -9,9 +9,9 @@ Public Class ToolsTests
                   End Function)
     End Function
 
-    ''' <summary>The INI parser reads a folder and sorts every column both ways, Occurrence too.</summary>
+    ''' <summary>The INI parser reads a folder, sorts every column both ways (Occurrence too), and its edit window saves a value into the file.</summary>
     <Fact>
-    Public Sub IniParserSortsEveryColumn()
+    Public Sub IniParserSortsAndSavesEditedValue()
         Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-ini-" & Guid.NewGuid().ToString("N"))).FullName
         Dim ini As String = Path.Combine(folder, "Game.ini")
         File.WriteAllText(ini, "[Server]" & vbCrLf & "Mod=alpha" & vbCrLf & "Mod=beta" & vbCrLf & "Name=Alpha" & vbCrLf)
@@ -29,6 +29,12 @@ Public Class ToolsTests
             Assert.Equal(3, Ui(Function() parser.lstINI.Items.Count))
         Next
         Assert.Equal("2", Ui(Function() parser.lstINI.Items(0).SubItems(5).Text))
+        Ui(Sub() parser.lstINI.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(3).Text = "beta").Selected = True)
+        Dim editor = Form(Function() _Game_Server_Manager.My.MyProject.Forms.GRAVINIParserEditField)
+        Ui(Sub() editor.txtValue.Text = "gamma")
+        Post(Sub() editor.butSave.PerformClick())
+        Assert.Equal("Value saved successfully!", TakeMessageBox())
+        Assert.Equal("[Server]" & vbCrLf & "Mod=alpha" & vbCrLf & "Mod=gamma" & vbCrLf & "Name=Alpha" & vbCrLf, File.ReadAllText(ini))
         Ui(Sub() parser.Close())
     End Sub
 
