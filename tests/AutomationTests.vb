@@ -3,7 +3,7 @@ Public Class AutomationTests
 
     ''' <summary>Writes a trigger file once the program has read the last one.</summary>
     Private Function Trigger(name As String, Optional text As String = "") As String
-        Expect(Function() Not Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.txt").Any(Function(f) Path.GetFileName(f) Like "[a-z]*[a-z12].txt" AndAlso Path.GetFileName(f) <> "builds.txt"))
+        Expect(AddressOf TriggerFilesRead)
         Dim file As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name)
         IO.File.WriteAllText(file, text)
         Return file
@@ -56,7 +56,7 @@ Public Class AutomationTests
     ''' <summary>A console line holding TelnetCMDBackup starts a backup.</summary>
     <Fact>
     Public Sub ConsoleOutputTriggersBackup()
-        Dim data As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-data-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim data As String = NewFolder("gsm-data-")
         Dim backups As String = Directory.CreateDirectory(data & "-backups").FullName
         File.WriteAllText(Path.Combine(data, "a.txt"), "a")
         Dim server As Process = Nothing
@@ -138,7 +138,7 @@ Public Class AutomationTests
     ''' <summary>backup.txt backs up; restart.txt restarts the server; parm2.txt restarts it with parameter set #2; update.txt runs maintenance.</summary>
     <Fact>
     Public Sub RemoteBackupRestartAndParameterFiles()
-        Dim data As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-data-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim data As String = NewFolder("gsm-data-")
         Dim backups As String = Directory.CreateDirectory(data & "-backups").FullName
         File.WriteAllText(Path.Combine(data, "a.txt"), "a")
         Dim server As Process = Nothing
@@ -159,7 +159,7 @@ Public Class AutomationTests
     ''' <summary>PuTTY is started with -telnet, the QueryIP host and the TelnetPort.</summary>
     <Fact>
     Public Sub PuttyButtonStartsPuttyWithTheConsoleAddress()
-        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-putty-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim folder As String = NewFolder("gsm-putty-")
         Dim putty As String = Path.Combine(folder, "putty")
         File.WriteAllText(putty, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & folder & "/args""" & vbLf)
         Process.Start("chmod", "+x """ & putty & """").WaitForExit()

@@ -93,10 +93,19 @@ Public Module Harness
         Return port
     End Function
 
+    ''' <summary>A new empty folder under the temporary folder.</summary>
+    Public Function NewFolder(prefix As String) As String
+        Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), prefix & Guid.NewGuid().ToString("N"))).FullName
+    End Function
+
+    ''' <summary>True once no remote trigger file waits in the program folder.</summary>
+    Public Function TriggerFilesRead() As Boolean
+        Return {"update", "backup", "start", "stop", "restart", "parm1", "parm2", "telnetsend", "profileswitch"}.All(Function(name) Not File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name & ".txt")))
+    End Function
+
     ''' <summary>A new folder holding a copy of the game server stand-in, for jobs that write beside it.</summary>
     Public Function GameServerCopy() As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "gsm-server-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
+        Dim folder As String = NewFolder("gsm-server-")
         Dim copy As String = Path.Combine(folder, "gameserver")
         File.Copy(GameServerPath, copy)
         Process.Start("chmod", "+x """ & copy & """").WaitForExit()
@@ -243,6 +252,6 @@ Public MustInherit Class ProgramTest
         Dim main = Ui(Function() _Game_Server_Manager.My.MyProject.Forms.m_Main)
         If main Is Nothing Then Return
         WaitFor(Function() Not (main.bgwTelnet.IsBusy OrElse main.bgwBackup.IsBusy OrElse main.bgwGetServerInfo.IsBusy OrElse main.bgwPerformMaintenance.IsBusy OrElse main.bgwRunBeforeStartCheck.IsBusy) AndAlso
-                            {"update", "backup", "start", "stop", "restart", "parm1", "parm2", "telnetsend", "profileswitch"}.All(Function(name) Not File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name & ".txt"))), 30)
+                            TriggerFilesRead(), 30)
     End Sub
 End Class

@@ -45,7 +45,7 @@ Public Class MaintenanceTests
     ''' <summary>Perform maintenance backs up, stops the server, waits DelayBeforeRestart and starts it again.</summary>
     <Fact>
     Public Sub PerformMaintenanceBacksUpAndRestarts()
-        Dim data As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-data-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim data As String = NewFolder("gsm-data-")
         Dim backups As String = Directory.CreateDirectory(data & "-backups").FullName
         File.WriteAllText(Path.Combine(data, "world.sav"), "saved world")
         UseProfile("ProgramParameters", "-name Maintained", "BackupFolder", data.Replace("/", "\"), "BackupDestination", backups.Replace("/", "\"), "RunBeforeStart", "False", "DelayBeforeRestart", "2")
@@ -63,7 +63,7 @@ Public Class MaintenanceTests
     ''' <summary>Backup now zips each backup folder into the destination and says so.</summary>
     <Fact>
     Public Sub BackupNowZipsEachFolder()
-        Dim first As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-data-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim first As String = NewFolder("gsm-data-")
         Dim second As String = Directory.CreateDirectory(first & "-two").FullName
         Dim backups As String = Directory.CreateDirectory(first & "-backups").FullName
         File.WriteAllText(Path.Combine(first, "a.txt"), "a")

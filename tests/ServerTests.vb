@@ -101,7 +101,7 @@ Public Class ServerTests
     Public Sub DailyRestartAndBackupRunAtTheirTime()
         Dim web As Process = Nothing
         Dim port As Integer = StartWebStandIn(web)
-        Dim data As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-data-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim data As String = NewFolder("gsm-data-")
         Dim backups As String = Directory.CreateDirectory(data & "-backups").FullName
         File.WriteAllText(Path.Combine(data, "a.txt"), "a")
         Dim at As Date = Now.AddSeconds(65)

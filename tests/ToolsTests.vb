@@ -12,7 +12,7 @@ Public Class ToolsTests
     ''' <summary>The INI parser reads a folder, sorts every column both ways (Occurrence too), and its edit window saves a value into the file.</summary>
     <Fact>
     Public Sub IniParserSortsAndSavesEditedValue()
-        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-ini-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim folder As String = NewFolder("gsm-ini-")
         Dim ini As String = Path.Combine(folder, "Game.ini")
         File.WriteAllText(ini, "[Server]" & vbCrLf & "Mod=alpha" & vbCrLf & "Mod=beta" & vbCrLf & "Name=Alpha" & vbCrLf)
         UseProfile("ServerSettingsFile", ini, "ProgramLocation", Path.Combine(folder, "gameserver"))
@@ -113,7 +113,7 @@ Public Class ToolsTests
     <Fact>
     Public Sub ChartsAreSavedAndCleared()
         Dim q As Integer = FreePort(), c As Integer = FreePort() : FreePort()
-        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "gsm-charts-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim folder As String = NewFolder("gsm-charts-")
         UseProfile("QueryIP", "127.0.0.1:" & q, "QueryType", "1", "QueryServer", "True", "DetectViaQuery", "True", "SaveChartPics", "True",
                    "PlayerChartFilename", Path.Combine(folder, "players.jpg"), "CPUChartFilename", Path.Combine(folder, "cpu.jpg"), "NICChartFilename", Path.Combine(folder, "nic.jpg"))
         StartGameServer(q, c)
