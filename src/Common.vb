@@ -176,11 +176,14 @@ Public Class Common
 
         On Error Resume Next
 
-        ' Callers append file names straight onto the result, so it must end with a backslash.
-        If Mid(thePath, Len(thePath)) = "\" Then
+        ' Callers append file names straight onto the result, so it must end with the system's
+        ' path separator. Backslashes become that separator, so the result matches the paths
+        ' that the file system gives back.
+        thePath = Replace(thePath, "\", IO.Path.DirectorySeparatorChar)
+        If Mid(thePath, Len(thePath)) = IO.Path.DirectorySeparatorChar Then
             Return thePath
         Else
-            Return thePath & "\"
+            Return thePath & IO.Path.DirectorySeparatorChar
         End If
 
     End Function

@@ -86,6 +86,22 @@ Public Module Harness
         Return text
     End Function
 
+    ''' <summary>Waits for a file dialog, enters the file name and clicks its Open or Save button.</summary>
+    Public Sub AnswerFileDialog(fileName As String)
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Assert.True(WaitFor(Function()
+                                For Each form As Form In Application.OpenForms
+                                    Dim owner As Reflection.FieldInfo = form.GetType().GetField("owner", flags)
+                                    If form.Visible AndAlso owner IsNot Nothing AndAlso TypeOf owner.GetValue(form) Is FileDialog Then
+                                        CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(owner.GetValue(form)), ComboBox).Text = fileName
+                                        CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(owner.GetValue(form)), Button).PerformClick()
+                                        Return True
+                                    End If
+                                Next
+                                Return False
+                            End Function), "No file dialog opened.")
+    End Sub
+
     ''' <summary>Starts the web stand-in on a free port.</summary>
     Public Function StartWebStandIn(ByRef standIn As Process) As Integer
         Dim port As Integer = FreePort()

@@ -19,8 +19,6 @@ Public Class ToolsTests
         Dim main = MainForm
         Ui(Sub() main.iniParserGenericMode = True)
         Dim parser = Form(Function() _Game_Server_Manager.My.MyProject.Forms.GRAVINIParser)
-        ' The filename filter starts as the folder with a trailing backslash, which no path here holds.
-        Ui(Sub() parser.txtFilterFilename.Text = "Game.ini")
         Expect(Function() parser.lstINI.Items.Count = 3)
         For column As Integer = 0 To parser.lstINI.Columns.Count - 1
             Dim index As Integer = column
@@ -35,6 +33,41 @@ Public Class ToolsTests
         Post(Sub() editor.butSave.PerformClick())
         Assert.Equal("Value saved successfully!", TakeMessageBox())
         Assert.Equal("[Server]" & vbCrLf & "Mod=alpha" & vbCrLf & "Mod=gamma" & vbCrLf & "Name=Alpha" & vbCrLf, File.ReadAllText(ini))
+        Ui(Sub() parser.Close())
+    End Sub
+
+    ''' <summary>In GRAV mode the parser finds CAGGame\Config from a server under Binaries\win64; a friendly name is added, exported, and an import writes the value back.</summary>
+    <Fact>
+    Public Sub IniParserFriendlyNamesExportAndImport()
+        Dim folder As String = NewFolder("gsm-grav-")
+        Dim ini As String = Path.Combine(Directory.CreateDirectory(Path.Combine(folder, "CAGGame", "Config")).FullName, "Game.ini")
+        File.WriteAllText(ini, "[Server]" & vbCrLf & "Name=Alpha" & vbCrLf & "Port=7777" & vbCrLf)
+        File.Delete(Common.ProgPath & "GRAVConfigList.txt")
+        UseProfile("ProgramLocation", Path.Combine(folder, "Binaries", "win64", "gameserver").Replace("/", "\"))
+        Dim main = MainForm
+        Ui(Sub() main.iniParserGenericMode = False)
+        Dim parser = Form(Function() _Game_Server_Manager.My.MyProject.Forms.GRAVINIParser)
+        Ui(Sub() parser.chkShowFriendlyOnly.Checked = False)
+        Expect(Function() parser.lstINI.Items.Count = 2)
+        Ui(Sub() parser.lstINI.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(2).Text = "Port").Selected = True)
+        Dim editor = Form(Function() _Game_Server_Manager.My.MyProject.Forms.GRAVINIParserEditField)
+        Ui(Sub() editor.txtFriendlyName.Text = "Server port")
+        Post(Sub() editor.butAddFriendly.PerformClick())
+        Assert.Equal("Friendly name added!", TakeMessageBox())
+        Ui(Sub() editor.Close())
+        Ui(Sub() parser.chkShowFriendlyOnly.Checked = True)
+        Expect(Function() parser.lstINI.Items.Count = 1 AndAlso parser.lstINI.Items(0).Text = "Server port")
+        Dim export As String = Path.Combine(folder, "settings.gex")
+        Post(Sub() parser.butExport.PerformClick())
+        TakeMessageBox()
+        AnswerFileDialog(export)
+        Assert.Equal("Export completed successfully!", TakeMessageBox())
+        Assert.Equal("Server,,Port,," & ini & ",,7777,,1", File.ReadAllText(export))
+        File.WriteAllText(ini, "[Server]" & vbCrLf & "Name=Alpha" & vbCrLf & "Port=1" & vbCrLf)
+        Post(Sub() parser.butImport.PerformClick())
+        AnswerFileDialog(export)
+        Assert.Equal("Import completed successfully!", TakeMessageBox())
+        Assert.Contains("Port=7777" & vbCrLf, File.ReadAllText(ini))
         Ui(Sub() parser.Close())
     End Sub
 
@@ -107,6 +140,27 @@ Public Class ToolsTests
            End Sub)
         Expect(Function() Not settings.Visible)
         Assert.Contains("-name After", File.ReadAllText(profile))
+    End Sub
+
+    ''' <summary>Quick Tasks "Change profile" loads the chosen profile into Settings; Create New Profile writes the form's values to a new profile and switches to it.</summary>
+    <Fact>
+    Public Sub ProfilesAreChangedAndCreated()
+        Dim other As String = UseProfile("ProgramParameters", "-name Other")
+        UseProfile("ProgramParameters", "-name First")
+        Dim main = MainForm
+        Post(Sub() main.mnuQuickTasksChangeProfile.PerformClick())
+        AnswerFileDialog(other)
+        Dim settings = Ui(Function() _Game_Server_Manager.My.MyProject.Forms.Settings)
+        Expect(Function() settings.txtParameters.Text = "-name Other")
+        Assert.Equal(other, _Game_Server_Manager.My.MySettings.Default.Profile)
+        Dim created As String = Path.Combine(NewFolder("gsm-profile-"), "Created")
+        Ui(Sub() settings.txtParameters.Text = "-name Created")
+        Post(Sub() settings.butSaveSettingsToProfile.PerformClick())
+        AnswerFileDialog(created)
+        Expect(Function() _Game_Server_Manager.My.MySettings.Default.Profile = created & ".cfg" AndAlso File.ReadAllText(created & ".cfg").Contains("-name Created"))
+        Assert.DoesNotContain("-name Created", File.ReadAllText(other))
+        Ui(Sub() settings.butOK.PerformClick())
+        Expect(Function() main.Text.EndsWith(" - Created"))
     End Sub
 
     ''' <summary>With SaveChartPics, each query and performance reading writes the chart images; Clear Graph History empties the charts.</summary>
