@@ -71,7 +71,7 @@ Public Class ToolsTests
         Ui(Sub() parser.Close())
     End Sub
 
-    ''' <summary>The GRAV command line generator reads ProgramParameters into its controls, rebuilds the line as they change, and Set stores it.</summary>
+    ''' <summary>The GRAV command line generator reads ProgramParameters into its controls, rebuilds the line as they change; Set stores it and Copy puts it on the clipboard.</summary>
     <Fact>
     Public Sub GravCommandLineReadsRebuildsAndSets()
         UseProfile("ProgramParameters", "brokerstart?steamsockets?Port=7777?PeerPort=7778?QueryPort=27015?MaxPlayers=32?ServerName=""Alpha""?allowpvp=1?DoBaseDecay=0 -seekfreeloadingserver")
@@ -86,6 +86,9 @@ Public Class ToolsTests
         Post(Sub() generator.butSet.PerformClick())
         TakeMessageBox()
         Assert.Equal(Ui(Function() generator.txtCommandLine.Text), Config.GetOption("ProgramParameters"))
+        Post(Sub() generator.butCopy.PerformClick())
+        TakeMessageBox()
+        Assert.Equal(Config.GetOption("ProgramParameters"), Ui(Function() Clipboard.GetText()))
         Ui(Sub() generator.Close())
     End Sub
 
