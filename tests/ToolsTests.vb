@@ -9,7 +9,7 @@ Public Class ToolsTests
                   End Function)
     End Function
 
-    ''' <summary>The INI parser reads a folder, sorts every column both ways (Occurrence too), and its edit window saves a value into the file.</summary>
+    ''' <summary>The INI parser reads a folder, filters, sorts every column both ways (Occurrence too), and its edit window saves a value into the file.</summary>
     <Fact>
     Public Sub IniParserSortsAndSavesEditedValue()
         Dim folder As String = NewFolder("gsm-ini-")
@@ -20,6 +20,16 @@ Public Class ToolsTests
         Ui(Sub() main.iniParserGenericMode = True)
         Dim parser = Form(Function() _Game_Server_Manager.My.MyProject.Forms.GRAVINIParser)
         Expect(Function() parser.lstINI.Items.Count = 3)
+        ' The filter boxes combine: key Mod and a value holding "l" leave alpha alone, not Name=Alpha.
+        Ui(Sub()
+               parser.txtFilterKey.Text = "Mod"
+               parser.txtFilterValue.Text = "l"
+           End Sub)
+        Assert.Equal("alpha", Ui(Function() parser.lstINI.Items.Cast(Of ListViewItem).Single().SubItems(3).Text))
+        Ui(Sub()
+               parser.txtFilterKey.Text = ""
+               parser.txtFilterValue.Text = ""
+           End Sub)
         For column As Integer = 0 To parser.lstINI.Columns.Count - 1
             Dim index As Integer = column
             Ui(Sub() parser.lstINI.GetType().GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(parser.lstINI, {New ColumnClickEventArgs(index)}))
