@@ -56,11 +56,9 @@ Public Class AutomationTests
     ''' <summary>A console line holding TelnetCMDBackup starts a backup.</summary>
     <Fact>
     Public Sub ConsoleOutputTriggersBackup()
-        Dim data As String = NewFolder("gsm-data-")
-        Dim backups As String = Directory.CreateDirectory(data & "-backups").FullName
-        File.WriteAllText(Path.Combine(data, "a.txt"), "a")
+        Dim backups As String = Nothing
         Dim server As Process = Nothing
-        ServerProfile(server, False, "TelnetCommands", "True", "TelnetCMDBackup", "backup please", "BackupFolder", data.Replace("/", "\"), "BackupDestination", backups.Replace("/", "\"))
+        ServerProfile(server, False, {"TelnetCommands", "True", "TelnetCMDBackup", "backup please"}.Concat(BackupFolders("a.txt", backups)).ToArray())
         Dim main = MainForm
         Click(main.butClear)
         Click(main.butTelnetStart)
@@ -138,11 +136,9 @@ Public Class AutomationTests
     ''' <summary>backup.txt backs up; restart.txt restarts the server; parm2.txt restarts it with parameter set #2; update.txt runs maintenance.</summary>
     <Fact>
     Public Sub RemoteBackupRestartAndParameterFiles()
-        Dim data As String = NewFolder("gsm-data-")
-        Dim backups As String = Directory.CreateDirectory(data & "-backups").FullName
-        File.WriteAllText(Path.Combine(data, "a.txt"), "a")
+        Dim backups As String = Nothing
         Dim server As Process = Nothing
-        ServerProfile(server, False, "BackupFolder", data.Replace("/", "\"), "BackupDestination", backups.Replace("/", "\"), "TelnetCMDCL2CMD", "-name SetTwo", "DelayBeforeRestart", "2")
+        ServerProfile(server, False, {"TelnetCMDCL2CMD", "-name SetTwo", "DelayBeforeRestart", "2"}.Concat(BackupFolders("a.txt", backups)).ToArray())
         Dim main = MainForm
         Trigger("backup.txt")
         Expect(Function() Directory.GetFiles(backups, "*.zip").Length = 1)

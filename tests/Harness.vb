@@ -114,6 +114,17 @@ Public Module Harness
         Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), prefix & Guid.NewGuid().ToString("N"))).FullName
     End Function
 
+    ''' <summary>
+    ''' A new data folder holding the file, and an empty backup destination beside it. Returns the profile
+    ''' options that name them, with backslashes, as the program names each zip after the last "\" part.
+    ''' </summary>
+    Public Function BackupFolders(file As String, ByRef destination As String) As String()
+        Dim data As String = NewFolder("gsm-data-")
+        destination = Directory.CreateDirectory(data & "-backups").FullName
+        IO.File.WriteAllText(Path.Combine(data, file), file)
+        Return {"BackupFolder", data.Replace("/", "\"), "BackupDestination", destination.Replace("/", "\")}
+    End Function
+
     ''' <summary>True once no remote trigger file waits in the program folder.</summary>
     Public Function TriggerFilesRead() As Boolean
         Return {"update", "backup", "start", "stop", "restart", "parm1", "parm2", "telnetsend", "profileswitch"}.All(Function(name) Not File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name & ".txt")))

@@ -45,10 +45,8 @@ Public Class MaintenanceTests
     ''' <summary>Perform maintenance backs up, stops the server, waits DelayBeforeRestart and starts it again.</summary>
     <Fact>
     Public Sub PerformMaintenanceBacksUpAndRestarts()
-        Dim data As String = NewFolder("gsm-data-")
-        Dim backups As String = Directory.CreateDirectory(data & "-backups").FullName
-        File.WriteAllText(Path.Combine(data, "world.sav"), "saved world")
-        UseProfile("ProgramParameters", "-name Maintained", "BackupFolder", data.Replace("/", "\"), "BackupDestination", backups.Replace("/", "\"), "RunBeforeStart", "False", "DelayBeforeRestart", "2")
+        Dim backups As String = Nothing
+        UseProfile({"ProgramParameters", "-name Maintained", "RunBeforeStart", "False", "DelayBeforeRestart", "2"}.Concat(BackupFolders("world.sav", backups)).ToArray())
         Dim running As Process = StartProcess(GameServerPath, "-name Old")
         Dim main = MainForm
         Click(main.butPerformFullMaintenance)

@@ -101,14 +101,12 @@ Public Class ServerTests
     Public Sub DailyRestartAndBackupRunAtTheirTime()
         Dim web As Process = Nothing
         Dim port As Integer = StartWebStandIn(web)
-        Dim data As String = NewFolder("gsm-data-")
-        Dim backups As String = Directory.CreateDirectory(data & "-backups").FullName
-        File.WriteAllText(Path.Combine(data, "a.txt"), "a")
+        Dim backups As String = Nothing
         Dim at As Date = Now.AddSeconds(65)
         at = New Date(at.Year, at.Month, at.Day, at.Hour, at.Minute, 0).AddMinutes(1)
-        Dim server As Process = ServerProfile("TelnetShutdown", "False", "AutoRestart", "True", "RestartHours", CStr(at.Hour), "RestartMinutes", CStr(at.Minute), "DelayBeforeRestart", "2",
-                                              "Telnet1Min", "Daily restart in one minute", "DiscordNotifyRestartCommands", "True", "DiscordWebhookURL", "http://127.0.0.1:" & port & "/hook",
-                                              "TimedBackup", "True", "BackupHours", CStr(at.AddMinutes(-1).Hour), "BackupMinutes", CStr(at.AddMinutes(-1).Minute), "BackupFolder", data.Replace("/", "\"), "BackupDestination", backups.Replace("/", "\"))
+        Dim server As Process = ServerProfile({"TelnetShutdown", "False", "AutoRestart", "True", "RestartHours", CStr(at.Hour), "RestartMinutes", CStr(at.Minute), "DelayBeforeRestart", "2",
+                                               "Telnet1Min", "Daily restart in one minute", "DiscordNotifyRestartCommands", "True", "DiscordWebhookURL", "http://127.0.0.1:" & port & "/hook",
+                                               "TimedBackup", "True", "BackupHours", CStr(at.AddMinutes(-1).Hour), "BackupMinutes", CStr(at.AddMinutes(-1).Minute)}.Concat(BackupFolders("a.txt", backups)).ToArray())
         Dim main = MainForm
         Expect(Function() OutputOf(web).Contains("Webhook /hook: Daily restart in one minute") AndAlso Directory.GetFiles(backups, "*.zip").Length = 1, 130)
         Assert.False(server.HasExited)
