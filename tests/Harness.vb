@@ -180,10 +180,11 @@ Public Module Harness
         Dim file As String = Path.Combine(Path.GetTempPath(), "gsm-test-" & Guid.NewGuid().ToString("N") & ".cfg")
         Ui(Sub()
                If Not settingsCleared Then
-                   ' Settings saved by an earlier run would carry over; start from the program's defaults.
-                   Dim userConfig As String = Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath
-                   If IO.File.Exists(userConfig) Then IO.File.Delete(userConfig)
-                   _Game_Server_Manager.My.MySettings.Default.Reload()
+                   ' Settings saved by an earlier run would carry over; start from the program's defaults, as a first start does.
+                   For Each setting As Configuration.SettingsProperty In _Game_Server_Manager.My.MySettings.Default.Properties
+                       _Game_Server_Manager.My.MySettings.Default.PropertyValues.Remove(setting.Name)
+                       _Game_Server_Manager.My.MySettings.Default.PropertyValues.Add(New Configuration.SettingsPropertyValue(setting))
+                   Next
                    settingsCleared = True
                End If
                For Each setting As Configuration.SettingsProperty In _Game_Server_Manager.My.MySettings.Default.Properties

@@ -210,19 +210,20 @@ Public Class ToolsTests
         Assert.Equal(100D, bar.ScaleMaximum)
     End Sub
 
-    ''' <summary>With no profile yet, the first start writes Profiles/Default Profile.cfg from the program's defaults and loads it.</summary>
+    ''' <summary>With no profile yet, a start writes Profiles/Default Profile.cfg from the saved settings, which keep the program's defaults, and loads it.</summary>
     <Fact>
     Public Sub FirstStartWritesDefaultProfile()
         UseProfile()
         Dim defaultProfile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Profiles", "Default Profile.cfg")
         If File.Exists(defaultProfile) Then File.Delete(defaultProfile)
         Ui(Sub()
+               _Game_Server_Manager.My.MySettings.Default.Reload()
                _Game_Server_Manager.My.MySettings.Default.Profile = ""
                OpenSettings()
            End Sub)
         Assert.True(File.Exists(defaultProfile))
         Assert.Equal(defaultProfile.Replace("/", ""), _Game_Server_Manager.My.MySettings.Default.Profile.Replace("/", "").Replace("\", ""))
-        Assert.Equal(_Game_Server_Manager.My.MySettings.Default.CheckStatusInterval.ToString(), Config.GetOption("CheckStatusInterval"))
+        Assert.Equal(_Game_Server_Manager.My.MySettings.Default.Properties("MaxPlayersGraphItems").DefaultValue, Config.GetOption("MaxPlayersGraphItems"))
     End Sub
 
     ''' <summary>Moving or sizing the main window stores its place and size in the profile.</summary>
