@@ -178,8 +178,8 @@ Public Class Common
 
         ' Callers append file names straight onto the result, so it must end with the system's
         ' path separator. Backslashes become that separator, so the result matches the paths
-        ' that the file system gives back.
-        thePath = Replace(thePath, "\", IO.Path.DirectorySeparatorChar)
+        ' that the file system gives back. An empty path stays empty.
+        thePath = thePath.Replace("\", IO.Path.DirectorySeparatorChar)
         If Mid(thePath, Len(thePath)) = IO.Path.DirectorySeparatorChar Then
             Return thePath
         Else

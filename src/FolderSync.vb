@@ -393,7 +393,7 @@ Public Class FolderSync
         Try
 
             Dim strLiteSubFile As String = strFileName.Remove(0, Len(_properPath(strRootFolder)))
-            Dim i As Integer = InStrRev(strLiteSubFile, "\") - 1
+            Dim i As Integer = InStrRev(strLiteSubFile, IO.Path.DirectorySeparatorChar) - 1
             If i < 0 Then
                 _getSubFolder = ""
             Else

@@ -249,15 +249,15 @@ Module ProgramSpecificFunctions
 				Return strFolder & strAPPIDFile
 			End If
 
-			' Walks up one folder at a time; Mid keeps the trailing backslash, so each candidate
+			' Walks up one folder at a time; Mid keeps the trailing separator, so each candidate
 			' is "<parent>\steamapps\appmanifest_<id>.acf".
-			x = InStrRev(strFolder, "\")
+			x = InStrRev(strFolder, Path.DirectorySeparatorChar)
 			Do While x > 0
 				strPartialPath = Mid(strFolder, 1, x) & strAPPIDFile
 				If File.Exists(strPartialPath) Then
 					Return strPartialPath
 				End If
-				x = InStrRev(strFolder, "\", x - 1)
+				x = InStrRev(strFolder, Path.DirectorySeparatorChar, x - 1)
 			Loop
 			' "-1" here makes the manifest read fail too, so no update is reported.
 			Return "-1"

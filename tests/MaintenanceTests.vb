@@ -1,16 +1,23 @@
 Public Class MaintenanceTests
     Inherits ProgramTest
 
+    ''' <summary>The manifest in the install folder, two folders above the server in Binaries/win64.</summary>
     Private Function Manifest(server As String) As String
-        Return Path.Combine(Path.GetDirectoryName(server), "steamapps", "appmanifest_294420.acf")
+        Return Path.Combine(InstallFolder(server), "steamapps", "appmanifest_294420.acf")
+    End Function
+
+    Private Function InstallFolder(server As String) As String
+        Return Path.GetDirectoryName(Path.GetDirectoryName(Path.GetDirectoryName(server)))
     End Function
 
     Private Function SteamProfile(buildId As String, ParamArray options As String()) As String
-        Dim server As String = GameServerCopy()
+        Dim copy As String = GameServerCopy()
+        Dim server As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetDirectoryName(copy), "Binaries", "win64")).FullName, "gameserver")
+        File.Move(copy, server)
         Directory.CreateDirectory(Path.GetDirectoryName(Manifest(server)))
         File.WriteAllText(Manifest(server), """AppState""" & vbLf & "{" & vbLf & vbTab & """buildid""" & vbTab & vbTab & """" & buildId & """" & vbLf & "}" & vbLf)
         Dim all As New List(Of String) From {"ProgramLocation", server, "ProgramParameters", "-name Updated", "AutoUpdateAppID", "294420", "AutoUpdateBranch", "public",
-            "RunBeforeStartProgram", SteamCmdPath, "RunBeforeStartCommand", "+login anonymous +force_install_dir """ & Path.GetDirectoryName(server) & """ +app_update 294420 validate +quit"}
+            "RunBeforeStartProgram", SteamCmdPath, "RunBeforeStartCommand", "+login anonymous +force_install_dir """ & InstallFolder(server) & """ +app_update 294420 validate +quit"}
         all.AddRange(options)
         UseProfile(all.ToArray())
         Return server
@@ -58,19 +65,24 @@ Public Class MaintenanceTests
         End Using
     End Sub
 
-    ''' <summary>Backup now zips each backup folder into the destination and says so.</summary>
+    ''' <summary>Backup now zips each backup folder, with its subfolders, into the destination and says so.</summary>
     <Fact>
     Public Sub BackupNowZipsEachFolder()
         Dim first As String = NewFolder("gsm-data-")
         Dim second As String = Directory.CreateDirectory(first & "-two").FullName
         Dim backups As String = Directory.CreateDirectory(first & "-backups").FullName
         File.WriteAllText(Path.Combine(first, "a.txt"), "a")
+        File.WriteAllText(Path.Combine(Directory.CreateDirectory(Path.Combine(first, "sub", "deeper")).FullName, "d.txt"), "d")
+        File.WriteAllText(Path.Combine(first, "sub", "a.txt"), "sub a")
         File.WriteAllText(Path.Combine(second, "b.txt"), "b")
         UseProfile("BackupFolder", first.Replace("/", "\"), "BackupFolder2", second.Replace("/", "\"), "BackupDestination", backups.Replace("/", "\"))
         Dim main = MainForm
         Click(main.butBackupNow)
         Assert.Equal("Backup completed successfully!", TakeMessageBox())
         Assert.Equal(2, Directory.GetFiles(backups, "*.zip", SearchOption.AllDirectories).Length)
+        Using archive As New Ionic.Zip.ZipFile(Directory.GetFiles(backups, "*" & Path.GetFileName(first) & ".zip").Single())
+            Assert.Equal({"a.txt", "sub/a.txt", "sub/deeper/d.txt"}, archive.Entries.Where(Function(entry) Not entry.IsDirectory).Select(Function(entry) entry.FileName).OrderBy(Function(name) name))
+        End Using
     End Sub
 
     ''' <summary>Quick Tasks "Run maintenance program" runs RunBeforeStartProgram with RunBeforeStartCommand.</summary>

@@ -46,16 +46,22 @@ Public Class ToolsTests
         Ui(Sub() parser.Close())
     End Sub
 
-    ''' <summary>In GRAV mode the parser finds CAGGame\Config from a server under Binaries\win64; a friendly name is added, exported, and an import writes the value back.</summary>
+    ''' <summary>In GRAV mode the parser finds CAGGame\Config from a server under Binaries\win64, and says so when the server is elsewhere; a friendly name is added, exported, and an import writes the value back.</summary>
     <Fact>
     Public Sub IniParserFriendlyNamesExportAndImport()
         Dim folder As String = NewFolder("gsm-grav-")
         Dim ini As String = Path.Combine(Directory.CreateDirectory(Path.Combine(folder, "CAGGame", "Config")).FullName, "Game.ini")
         File.WriteAllText(ini, "[Server]" & vbCrLf & "Name=Alpha" & vbCrLf & "Port=7777" & vbCrLf)
         File.Delete(Common.ProgPath & "GRAVConfigList.txt")
-        UseProfile("ProgramLocation", Path.Combine(folder, "Binaries", "win64", "gameserver").Replace("/", "\"))
+        UseProfile("ProgramLocation", Path.Combine(folder, "gameserver").Replace("/", "\"))
         Dim main = MainForm
         Ui(Sub() main.iniParserGenericMode = False)
+        Post(Sub() _Game_Server_Manager.My.MyProject.Forms.GRAVINIParser.Show())
+        Assert.StartsWith("Could not locate the GRAV config folder.", TakeMessageBox())
+        Ui(Sub()
+               _Game_Server_Manager.My.MyProject.Forms.GRAVINIParser.Close()
+               Config.SetOption("ProgramLocation", Path.Combine(folder, "Binaries", "win64", "gameserver").Replace("/", "\"))
+           End Sub)
         Dim parser = Form(Function() _Game_Server_Manager.My.MyProject.Forms.GRAVINIParser)
         Ui(Sub() parser.chkShowFriendlyOnly.Checked = False)
         Expect(Function() parser.lstINI.Items.Count = 2)
