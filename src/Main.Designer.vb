@@ -1346,12 +1346,13 @@ Partial Class Main
         Me.TableLayoutPanel4.Controls.Add(Me.Label8, 0, 5)
         Me.TableLayoutPanel4.Controls.Add(Me.butINIFileParser, 0, 0)
         Me.TableLayoutPanel4.Controls.Add(Me.butNWNCommandLineGen, 0, 6)
-        Me.TableLayoutPanel4.Controls.Add(Me.butEmpyrionTelnetParser, 1, 6)
+        Me.TableLayoutPanel4.Controls.Add(Me.butEmpyrionTelnetParser, 2, 7)
         Me.TableLayoutPanel4.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel4.Location = New System.Drawing.Point(4, 4)
         Me.TableLayoutPanel4.Margin = New System.Windows.Forms.Padding(4)
         Me.TableLayoutPanel4.Name = "TableLayoutPanel4"
-        Me.TableLayoutPanel4.RowCount = 7
+        Me.TableLayoutPanel4.RowCount = 8
+        Me.TableLayoutPanel4.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 14.28572!))
         Me.TableLayoutPanel4.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 14.28572!))
         Me.TableLayoutPanel4.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 14.28572!))
         Me.TableLayoutPanel4.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 14.28572!))
@@ -1528,11 +1529,12 @@ Partial Class Main
         '
         'butEmpyrionTelnetParser
         '
+        Me.butEmpyrionTelnetParser.Dock = System.Windows.Forms.DockStyle.Fill
         Me.butEmpyrionTelnetParser.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.butEmpyrionTelnetParser.Location = New System.Drawing.Point(415, 398)
+        Me.butEmpyrionTelnetParser.Location = New System.Drawing.Point(388, 340)
         Me.butEmpyrionTelnetParser.Margin = New System.Windows.Forms.Padding(4)
         Me.butEmpyrionTelnetParser.Name = "butEmpyrionTelnetParser"
-        Me.butEmpyrionTelnetParser.Size = New System.Drawing.Size(376, 48)
+        Me.butEmpyrionTelnetParser.Size = New System.Drawing.Size(19, 39)
         Me.butEmpyrionTelnetParser.TabIndex = 17
         Me.butEmpyrionTelnetParser.Text = "Server Information"
         Me.ToolTip1.SetToolTip(Me.butEmpyrionTelnetParser, "This screen parses Telnet data to retrieve detailed information on the running se" &

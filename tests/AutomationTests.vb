@@ -103,14 +103,14 @@ Public Class AutomationTests
         Expect(Function() OutputOf(web).Contains("Server is **Offline**."))
     End Sub
 
-    ''' <summary>The network line shows the LAN address and the IP echo's answer, and logs a change.</summary>
+    ''' <summary>The network line shows the LAN address and the IP echo's answer, reached by a host name, and logs a change.</summary>
     <Fact>
     Public Sub NetworkLineShowsLanAndWanAddresses()
         Dim web As Process = Nothing
         Dim port As Integer = StartWebStandIn(web)
         UseProfile()
         Dim main = MainForm
-        ExternalIPURL = "http://127.0.0.1:" & port & "/"
+        ExternalIPURL = "http://localhost:" & port & "/"
         Click(main.butRefresh)
         Expect(Function() main.lblIPAddress.Text.StartsWith("LAN: ") AndAlso main.lblIPAddress.Text.EndsWith(", WAN: 127.0.0.1"))
         Expect(Function() File.ReadAllText(strLogFilePath).Contains("WAN IP address: 127.0.0.1"))

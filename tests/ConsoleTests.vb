@@ -73,6 +73,8 @@ Public Class ConsoleTests
         Ui(Sub()
                Assert.Equal("2.5", parser.lblVersion.Text)
                Assert.Equal("Survival", parser.lblMode.Text)
+               Assert.Equal("Reserve processes: available: 1", parser.lblPF02.Text)
+               Assert.True(main.butEmpyrionTelnetParser.Width > TextRenderer.MeasureText(main.butEmpyrionTelnetParser.Text, main.butEmpyrionTelnetParser.Font).Width)
                parser.Close()
            End Sub)
         Click(main.butTelnetStop)

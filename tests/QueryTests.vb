@@ -26,12 +26,18 @@ Public Class QueryTests
            End Sub)
     End Sub
 
+    ''' <summary>Once the server no longer answers, Refresh status shows the error and empties the lists.</summary>
     <Fact>
     Public Sub QueryWithNoServerShowsError()
-        Dim q As Integer = FreePort()
+        Dim q As Integer = FreePort(), c As Integer = FreePort() : FreePort()
         UseProfile("QueryServer", "True", "DetectViaQuery", "True", "QueryIP", "127.0.0.1:" & q, "QueryType", "1")
+        Dim server As Process = StartGameServer(q, c)
         Dim main = MainForm
         Click(main.butRefreshStatus)
-        Expect(Function() main.lblServername.Text = "Error retrieving server info")
+        Expect(Function() main.lstPlayers.Items.Count = 2)
+        server.Kill()
+        server.WaitForExit()
+        Click(main.butRefreshStatus)
+        Expect(Function() main.lblServername.Text = "Error retrieving server info" AndAlso main.lstPlayers.Items.Count = 0 AndAlso main.lstServerInfo.Items.Count = 0)
     End Sub
 End Class

@@ -101,8 +101,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property MarkerSize As Integer = 5
         Public Property MarkerColor As Color = Color.Empty
         Public Property MarkerStyle As MarkerStyle = MarkerStyle.None
-        ''' <summary>The bound points as (X, Y); a date X is held as its OLE automation value.</summary>
-        Public ReadOnly Property Points As New List(Of PointF)
+        ''' <summary>The bound points as (X, Y); a date X is held as its OLE automation value, at full precision.</summary>
+        Public ReadOnly Property Points As New List(Of (X As Double, Y As Double))
     End Class
 
     Public Class Chart
@@ -148,7 +148,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                         Dim value As Object = row(s.XValueMember)
                         x = If(TypeOf value Is Date, CDate(value).ToOADate(), CDbl(value))
                     End If
-                    s.Points.Add(New PointF(CSng(x), CSng(row(s.YValueMembers))))
+                    s.Points.Add((x, CDbl(row(s.YValueMembers))))
                 Next
             Next
         End Sub
@@ -187,7 +187,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
             Dim xMin As Double = Double.MaxValue, xMax As Double = Double.MinValue, yMin As Double = 0, yMax As Double = 0
             For Each s As Series In Series
-                For Each p As PointF In s.Points
+                For Each p In s.Points
                     xMin = Math.Min(xMin, p.X) : xMax = Math.Max(xMax, p.X)
                     yMin = Math.Min(yMin, p.Y) : yMax = Math.Max(yMax, p.Y)
                 Next
@@ -222,7 +222,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 For Each s As Series In Series
                     If s.Points.Count = 0 Then Continue For
                     Dim pts As New List(Of PointF)
-                    For Each p As PointF In s.Points
+                    For Each p In s.Points
                         pts.Add(toScreen(p.X, p.Y))
                     Next
                     If s.ChartType = SeriesChartType.Area Then

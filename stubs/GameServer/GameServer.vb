@@ -93,7 +93,7 @@ Module GameServer
                     answer.Add("= Seed:     " & Options("seed"))
                     answer.Add("Uptime=" & CInt((Now - Started).TotalSeconds) & "s heap=64MB fps=30 players=" & Players.Count & " pfs=1 ")
                     answer.Add("Playfield servers connected: 1 (Akua)")
-                    answer.Add("  Reserve processes: available: 1")
+                    answer.Add("  - Reserve processes: available: 1")
                 Case Else
                     answer.Add("Unknown command: " & words(0))
             End Select

@@ -1,14 +1,14 @@
 ' Stand-in for the web services Game Server Manager calls, which can't be reached here: a Discord
 ' webhook (a POST of JSON {"content": ...}, whose message it prints) and a plain-HTTP IP-echo service
-' (a GET, answered with the caller's address). It listens on http://127.0.0.1:PORT/ (PORT is its
-' first argument, 8080 when none is given) until it is ended.
+' (a GET, answered with the caller's address). It listens on port PORT (its first argument, 8080 when
+' none is given), whatever host name it is reached by, until it is ended.
 Imports System.Net
 Imports System.Web.Script.Serialization
 
 Module WebStandIn
     Sub Main(args As String())
         Dim listener As New HttpListener()
-        listener.Prefixes.Add("http://127.0.0.1:" & If(args.Length > 0, args(0), "8080") & "/")
+        listener.Prefixes.Add("http://+:" & If(args.Length > 0, args(0), "8080") & "/")
         listener.Start()
         Console.WriteLine("Web stand-in listening on " & listener.Prefixes.First())
         Do

@@ -41,18 +41,18 @@ Public Class aQueryLib
             _Type = type
         End Sub
 
-        ''' <summary>Asks the server; with no answer Parameters stays empty.</summary>
+        ''' <summary>Asks the server; with no answer Parameters and Players stay empty.</summary>
         Public Sub QueryServer()
             Parameters.Clear()
             Players.Clear()
-            If _Type <> GameType.Common Then
-                Try
-                    QuerySource()
-                Catch ex As SocketException
-                    If _Type = GameType.Source Then Throw
-                End Try
-            End If
-            If _Type <> GameType.Source AndAlso Parameters.Count = 0 Then QueryCommon()
+            Try
+                If _Type <> GameType.Common Then QuerySource()
+            Catch ex As SocketException
+            End Try
+            Try
+                If _Type <> GameType.Source AndAlso Parameters.Count = 0 Then QueryCommon()
+            Catch ex As SocketException
+            End Try
         End Sub
 
         Private Function Exchange(client As UdpClient, request As Byte()) As Byte()
