@@ -29,16 +29,24 @@ Public Module Harness
     Public Function Ui(Of T)(work As Func(Of T)) As T
         If uiForm Is Nothing Then
             Dim ready As New ManualResetEvent(False)
+            Dim failure As Exception = Nothing
             Dim thread As New Thread(Sub()
-                                         uiForm = New Form With {.ShowInTaskbar = False}
-                                         Dim unused = uiForm.Handle
+                                         Try
+                                             uiForm = New Form With {.ShowInTaskbar = False}
+                                             Dim unused = uiForm.Handle
+                                         Catch ex As Exception
+                                             ' Now and then Mono cannot open the X display here, and WinForms stays broken in this process.
+                                             uiForm = Nothing
+                                             failure = ex
+                                         End Try
                                          ready.Set()
-                                         Application.Run()
+                                         If failure Is Nothing Then Application.Run()
                                      End Sub)
             thread.SetApartmentState(ApartmentState.STA)
             thread.IsBackground = True
             thread.Start()
             ready.WaitOne()
+            If failure IsNot Nothing Then Throw New InvalidOperationException("The UI thread did not start: " & failure.GetBaseException().Message)
         End If
         Dim result As IAsyncResult = uiForm.BeginInvoke(work)
         If Not result.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("The UI thread is blocked, as by a message box.")
