@@ -96,7 +96,7 @@ Public Class ServerTests
         Expect(Function() RunningServers() = 1)
     End Sub
 
-    ''' <summary>Daily schedules: the timed backup runs at its hour and minute, and the server restarts at its own after the one-minute warning.</summary>
+    ''' <summary>Daily schedules: the server restarts at its hour and minute after the one-minute warning, and the timed backup runs at its own, a minute later.</summary>
     <Fact>
     Public Sub DailyRestartAndBackupRunAtTheirTime()
         Dim web As Process = Nothing
@@ -106,11 +106,12 @@ Public Class ServerTests
         at = New Date(at.Year, at.Month, at.Day, at.Hour, at.Minute, 0).AddMinutes(1)
         Dim server As Process = ServerProfile({"TelnetShutdown", "False", "AutoRestart", "True", "RestartHours", CStr(at.Hour), "RestartMinutes", CStr(at.Minute), "DelayBeforeRestart", "2",
                                                "Telnet1Min", "Daily restart in one minute", "DiscordNotifyRestartCommands", "True", "DiscordWebhookURL", "http://127.0.0.1:" & port & "/hook",
-                                               "TimedBackup", "True", "BackupHours", CStr(at.AddMinutes(-1).Hour), "BackupMinutes", CStr(at.AddMinutes(-1).Minute)}.Concat(BackupFolders("a.txt", backups)).ToArray())
+                                               "TimedBackup", "True", "BackupHours", CStr(at.AddMinutes(1).Hour), "BackupMinutes", CStr(at.AddMinutes(1).Minute)}.Concat(BackupFolders("a.txt", backups)).ToArray())
         Dim main = MainForm
-        Expect(Function() OutputOf(web).Contains("Webhook /hook: Daily restart in one minute") AndAlso Directory.GetFiles(backups, "*.zip").Length = 1, 130)
+        Expect(Function() OutputOf(web).Contains("Webhook /hook: Daily restart in one minute"), 130)
         Assert.False(server.HasExited)
         Assert.True(server.WaitForExit(70000))
         Expect(Function() RunningServers() = 1)
+        Expect(Function() Directory.GetFiles(backups, "*.zip").Length = 1, 70)
     End Sub
 End Class
