@@ -29,9 +29,8 @@ Public Class Common
             Dim strBuildDate As String = My.Application.Info.Version.Revision.ToString
             Dim strBuildYear As String = Left(strBuildDate, 2)
             Dim strBuildDay As String = Mid(strBuildDate, 3, Len(strBuildDate) - 2)
-            ' Month and day are both 01, so this parses the same whichever order the current
-            ' culture expects.
-            Dim theDate As Date = CDate("01/01/" & strBuildYear)
+            ' DateSerial reads a two-digit year as CDate does, whatever the culture's date order.
+            Dim theDate As Date = DateSerial(CInt(strBuildYear), 1, 1)
             theDate = theDate.AddDays(CDbl(strBuildDay) - 1)
             Return theDate
 
@@ -54,7 +53,8 @@ Public Class Common
     Shared Function usDate(ByVal theDate As Date, Optional ByVal dateSeperator As String = "/") As String
 
         Try
-            Dim newFormat As String = "MM" & dateSeperator & "dd" & dateSeperator & "yyyy"
+            ' The separator is quoted, so "/" stays "/" whatever the culture's date separator.
+            Dim newFormat As String = "MM'" & dateSeperator & "'dd'" & dateSeperator & "'yyyy"
             Return Format(theDate, newFormat)
         Catch myexception As Exception
             Return "Error"
@@ -65,7 +65,7 @@ Public Class Common
     Shared Function ukDate(ByVal theDate As Date, Optional ByVal dateSeperator As String = "/") As String
 
         Try
-            Dim newFormat As String = "dd" & dateSeperator & "MM" & dateSeperator & "yyyy"
+            Dim newFormat As String = "dd'" & dateSeperator & "'MM'" & dateSeperator & "'yyyy"
             Return Format(theDate, newFormat)
         Catch myexception As Exception
             Return "Error"
@@ -102,8 +102,9 @@ Public Class Common
         Graphics.DrawString(Text, Font, Brush, 0, 0)
         CreateTextIcon = Icon.FromHandle(Bitmap.GetHicon)
 
-        Bitmap = Nothing
-        Brush = Nothing
+        Graphics.Dispose()
+        Bitmap.Dispose()
+        Brush.Dispose()
     End Function
 
 

@@ -450,7 +450,7 @@ Public Class ConfigParser
             Dim StringToReplace As String = ""
             Dim NewSection As String = ""
             Dim ConfigFileData As String = My.Computer.FileSystem.ReadAllText(ConfigFile)
-            SectionStartsAt = InStr(ConfigFileData, Section)
+            SectionStartsAt = InStr(ConfigFileData, If(Section = "", "", "[" & Section & "]"))
 
             If SectionStartsAt < 1 Then
                 ' ListViewIndex -1 means a silent save: lookup failures return False without a
@@ -460,19 +460,21 @@ Public Class ConfigParser
                 Return False
             End If
             OccurranceStartAt = SectionStartsAt
-            ' Each pass finds the next place the key text appears after the previous hit,
-            ' starting from where the section text was found. Occurrance 2 therefore skips the
-            ' first match.
+            ' Each pass finds the next line that starts with the key and "=" after the previous
+            ' hit, starting from the section's header; the hit is the line feed before the key.
+            ' Occurrance 2 therefore skips the first match.
             For count = 1 To Occurrance
-                OccurranceStartAt = InStr(CInt(OccurranceStartAt + 1), ConfigFileData, Key)
+                OccurranceStartAt = InStr(CInt(OccurranceStartAt + 1), ConfigFileData, vbLf & Key & "=")
                 If OccurranceStartAt < 1 Then
                     If ListViewIndex <> -1 Then MsgBox("Could not locate occurrance " & Occurrance & " of the key '" & Key & "' in the config file. Save failed.", MsgBoxStyle.Exclamation)
                     Return False
                 End If
             Next
 
-            'get the next carage return after the start of the occurance
-            NextCRStartsAt = InStr(CInt(OccurranceStartAt), ConfigFileData, vbCrLf)
+            'get the end of the key's line: its CRLF or LF, or the end of a file with no newline after it
+            NextCRStartsAt = InStr(CInt(OccurranceStartAt + 1), ConfigFileData, vbLf)
+            If NextCRStartsAt < 1 Then NextCRStartsAt = Len(ConfigFileData) + 1
+            If Mid(ConfigFileData, NextCRStartsAt - 1, 1) = vbCr Then NextCRStartsAt -= 1
 
             If NextCRStartsAt < 1 Then
                 If ListViewIndex <> -1 Then MsgBox("Could not locate the end of the key '" & Key & "' in the config file. Save failed.", MsgBoxStyle.Exclamation)
@@ -481,10 +483,10 @@ Public Class ConfigParser
 
             'make our updated data
             StringToReplace = Key & "=" & Value
-            ' The key's whole line up to its CRLF is replaced, so text after the old value,
+            ' The key's whole line up to its line end is replaced, so text after the old value,
             ' such as a trailing comment, is dropped. With "Port=7777 ;x" and Value "8000",
             ' the line becomes "Port=8000".
-            NewSection = Mid(ConfigFileData, 1, OccurranceStartAt - 1) & StringToReplace & Mid(ConfigFileData, NextCRStartsAt)
+            NewSection = Mid(ConfigFileData, 1, OccurranceStartAt) & StringToReplace & Mid(ConfigFileData, NextCRStartsAt)
             My.Computer.FileSystem.WriteAllText(ConfigFile, NewSection, False)
 
             If ListViewIndex <> -1 Then
@@ -606,7 +608,7 @@ Public Class ConfigParser
                         ' Each line is Section,,Key,,Filename,,Value,,Occurrence, the order
                         ' ImportConfigSettings reads back. The filename is the full path, so
                         ' an import writes to that exact path.
-                        strFileContent = strFileContent & .Item("Section") & vExportDelimiter & .Item("Key") & vExportDelimiter & .Item("Filename") & vExportDelimiter & .Item("Value") & vExportDelimiter & rowcount + 1
+                        strFileContent = strFileContent & .Item("Section") & vExportDelimiter & .Item("Key") & vExportDelimiter & .Item("Filename") & vExportDelimiter & .Item("Value") & vExportDelimiter & .Item("Occurrence")
                     End With
                 Next
 

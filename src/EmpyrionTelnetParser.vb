@@ -34,6 +34,7 @@ Public Class EmpyrionTelnetParser
             If intPosStart > 0 Then
                 intPosStart += strToFind.Length
                 intPosEnd = InStr(intPosStart, strTelnetString, " ")
+                If intPosEnd = 0 Then intPosEnd = strTelnetString.Length + 1
                 Return Trim(Mid(strTelnetString, intPosStart, intPosEnd - intPosStart))
             Else
                 Return ""

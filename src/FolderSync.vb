@@ -665,6 +665,8 @@ Public Class FolderSync
                 Else
 
                     _folderCreate(strSyncDestination)
+                    ' Once made, the new destination is synced like an existing one, subfolders included.
+                    If Directory.Exists(strSyncDestination) Then _FolderSync(strSyncSource, strSyncRootSourceFolder, strSyncDestination) : Exit Sub
                 End If
             End If
             'do files in current folder

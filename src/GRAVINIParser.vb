@@ -316,8 +316,8 @@ Public Class GRAVINIParser
 
     Private Sub EditValue()
         If lstINI.SelectedItems.Count <> 0 Then
-            GRAVINIParserEditField.ShowDialog()
             GRAVINIParserEditField.intListViewSelectedItem = lstINI.SelectedItems.Item(0).Index
+            GRAVINIParserEditField.ShowDialog()
         End If
     End Sub
 
@@ -326,6 +326,11 @@ Public Class GRAVINIParser
     End Sub
 
     Private Sub butBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butBrowse.Click
+        If bgwProcessFiles.IsBusy = True Then
+            MsgBox("Please wait until parsing is complete.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+
         FolderBrowserDialog1.SelectedPath = configReader.ConfigFolder
         FolderBrowserDialog1.ShowDialog()
 

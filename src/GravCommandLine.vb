@@ -19,13 +19,15 @@ Public Class GravCommandLine
             Dim strQuestionMarkString As String
             Dim strSpaceString As String
             Dim intQuestionMark As Integer
-            ' An empty saved line, or one with no " -", gives 0 here; Mid then gets a length of -1
-            ' and throws, so the catch block rebuilds the line from the form defaults.
-            intQuestionMark = InStr(txtCommandLine.Text, " -")
+            ' The switches start at the first " -" after the last quote, so a quoted value may hold
+            ' " -". An empty saved line, or one with no " -", gives 0 here; Mid then gets a length
+            ' of -1 and throws, so the catch block rebuilds the line from the form defaults.
+            intQuestionMark = InStr(InStrRev(txtCommandLine.Text, Chr(34)) + 1, txtCommandLine.Text, " -")
             strQuestionMarkString = Mid(txtCommandLine.Text, 1, intQuestionMark - 1)
             strSpaceString = Mid(txtCommandLine.Text, intQuestionMark)
             Dim intCounter As Integer
-            Dim strSplitQuestionMarks() As String = Split(strQuestionMarkString, "?")
+            ' Splits on each "?" that is not inside quotes.
+            Dim strSplitQuestionMarks() As String = System.Text.RegularExpressions.Regex.Split(strQuestionMarkString, "\?(?=(?:[^""]*""[^""]*"")*[^""]*$)")
             ' No "?" means there are no pairs to read, so the line is rebuilt from the current
             ' controls.
             If UBound(strSplitQuestionMarks) = 0 Then
@@ -162,8 +164,8 @@ Public Class GravCommandLine
             strMiddlePart += strQuestionMark & "QueryPort=" & numQueryPort.Value
             strMiddlePart += strQuestionMark & "MaxPlayers=" & numMaxPlayers.Value
             strMiddlePart += strQuestionMark & "ServerName=" & Chr(34) & txtServerName.Text & Chr(34)
-            ' Passwords and MultiHome are written without quotes. No value may contain "?" or "
-            ' -", because the reader splits on both.
+            ' Passwords and MultiHome are written without quotes, so they may not contain "?" or "
+            ' -": the reader splits on both outside quotes.
             If chkGamePassword.Checked = True Then strMiddlePart += strQuestionMark & "GamePassword=" & txtGamePassword.Text
             If chkAdminPassword.Checked = True Then strMiddlePart += strQuestionMark & "AdminPassword=" & txtAdminPassword.Text
             If chkCloudFolder.Checked = True Then strMiddlePart += strQuestionMark & "CloudDir=" & Chr(34) & txtCloudFolder.Text & Chr(34)

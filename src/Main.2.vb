@@ -27,6 +27,7 @@ Partial Public Class Main
         For intGetArgument = 1 To UBound(strStartupArguments) 'jump first entry as it is the EXE
             Select Case strStartupArguments(intGetArgument)
                 Case "-profile"
+                    If intGetArgument = UBound(strStartupArguments) Then Exit For
                     'deal with importing new id if given
                     If File.Exists(strStartupArguments(intGetArgument + 1)) Then
                         ' The path is saved to settings before loading, so later launches without
@@ -74,9 +75,9 @@ Partial Public Class Main
 
     Sub checkForBackup()
 
-        ' TimedBackup must hold a Boolean string. CBool cannot convert the empty default, and with
-        ' no Try here the exception reaches the caller.
-        If CBool(CustomConfig.Config.GetOption("TimedBackup", "")) Then
+        ' TimedBackup must hold a Boolean string; a profile without it reads as False. With no Try
+        ' here, any other text reaches the caller as an exception.
+        If CBool(CustomConfig.Config.GetOption("TimedBackup", "False")) Then
 
             If bgwBackup.IsBusy Then
                 SetStatusBarTextBackup("Backup in progress")
@@ -579,9 +580,8 @@ Partial Public Class Main
         Try
 
 
-            ' The index wraps to 0 only on reaching Count exactly, so it must never be left above
-            ' Count.
-            If intCurrentCommand = strTelnetCommands.Count Then intCurrentCommand = 0
+            ' The index wraps to 0 on reaching Count, or past it when a shorter list was loaded.
+            If intCurrentCommand >= strTelnetCommands.Count Then intCurrentCommand = 0
 
             TelnetSend(strTelnetCommands(intCurrentCommand))
 

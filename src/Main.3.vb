@@ -300,9 +300,9 @@ Partial Public Class Main
                     bgwTelnet.ReportProgress(0, vbNewLine & "> No data returned.")
                     Exit While
                 End If
-                bolTelnetIAC = False
                 'Strip data not in use
                 For index As Integer = 0 To bytesRead - 1
+                    bolTelnetIAC = False
                     If data(index) > 0 Then
                         'Remove IAC codes
                         If data(index) > 240 Then
@@ -318,10 +318,10 @@ Partial Public Class Main
                 'Convert to string for processing
                 streamDataString = encoding.GetString(data, 0, bytesRead)
 
-                streamDataString.Replace(vbNullChar, "")
-                streamDataString.Replace(vbLf, vbNewLine)
-                streamDataString.Replace(Chr(12), "")
-                streamDataString.Replace(Chr(13), "")
+                streamDataString = streamDataString.Replace(vbNullChar, "")
+                streamDataString = streamDataString.Replace(Chr(13), "")
+                streamDataString = streamDataString.Replace(vbLf, vbNewLine)
+                streamDataString = streamDataString.Replace(Chr(12), "")
 
                 'Look for prompt at the end of a new string
                 If streamDataString.Trim.Length > 0 Then

@@ -43,6 +43,8 @@ Partial Public Class Main
                 lblServernameSep.Text = ""
                 lblServerVersion.Text = ""
                 lblPlayersOnline.Text = "-"
+                strPlayerList.Clear()
+                strPlayerScoreList.Clear()
 
             ElseIf e.ProgressPercentage = 10 Then
                 bolServerIsUp = False
@@ -52,6 +54,8 @@ Partial Public Class Main
                 lblServernameSep.Text = ""
                 lblServerVersion.Text = ""
                 lblPlayersOnline.Text = "-"
+                strPlayerList.Clear()
+                strPlayerScoreList.Clear()
 
             Else
 
@@ -124,6 +128,7 @@ Partial Public Class Main
                 End If
 
                 'Console > Players
+                intSelectedItem = 0
                 If lstPlayers.Items.Count > 0 Then
                     If lstPlayers.SelectedItems.Count = 1 Then
                         intSelectedItem = lstPlayers.SelectedItems(0).Index

@@ -254,7 +254,7 @@ Partial Public Class Main
     End Sub
 
     Public Sub AutoRestartButtonLoad()
-        chkAutoRestartIfNotRunning.Checked = Config.GetOption("RestartIfNotRunning", "")
+        chkAutoRestartIfNotRunning.Checked = Config.GetOption("RestartIfNotRunning", "False")
         If chkAutoRestartIfNotRunning.Checked Then
             chkAutoRestartIfNotRunning.Image = My.Resources.arrow_restart
         Else

@@ -148,7 +148,7 @@ Public Class NWNCommandLine
         GetModulesList(temp, strBaseNWNFolder)
         If temp.Count > 0 Then
             Dim x As Integer
-            For x = 1 To temp.Count - 1 ' skip first entry
+            For x = 0 To temp.Count - 1
                 theComboBox.Items.Add(temp.Item(x))
             Next
 

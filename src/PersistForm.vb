@@ -139,12 +139,12 @@ Public Class PersistForm
 
             ' A stored -1 falls back to the default, or to the current height when no default is
             ' given.
-            If CustomConfig.Config.GetOption(theForm.Name & "_Height", "") = -1 Then
+            If CustomConfig.Config.GetOption(theForm.Name & "_Height", "-1") = -1 Then
                 theForm.Height = strHeight
             Else
                 theForm.Height = CustomConfig.Config.GetOption(theForm.Name & "_Height", "")
             End If
-            If CustomConfig.Config.GetOption(theForm.Name & "_Width", "") = -1 Then
+            If CustomConfig.Config.GetOption(theForm.Name & "_Width", "-1") = -1 Then
                 theForm.Width = strWidth
             Else
                 theForm.Width = CustomConfig.Config.GetOption(theForm.Name & "_Width", "")
@@ -191,12 +191,12 @@ Public Class PersistForm
                 defTop = defaultTop
             End If
 
-            If CustomConfig.Config.GetOption(theForm.Name & "_Top", "") = -1 Then
+            If CustomConfig.Config.GetOption(theForm.Name & "_Top", "-1") = -1 Then
                 theForm.Top = defTop
             Else
                 theForm.Top = CustomConfig.Config.GetOption(theForm.Name & "_Top", "")
             End If
-            If CustomConfig.Config.GetOption(theForm.Name & "_Left", "") = -1 Then
+            If CustomConfig.Config.GetOption(theForm.Name & "_Left", "-1") = -1 Then
                 theForm.Left = defLeft
             Else
                 theForm.Left = CustomConfig.Config.GetOption(theForm.Name & "_Left", "")

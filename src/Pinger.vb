@@ -24,6 +24,7 @@ Public Class Pinger
     Private Sub PingResult(ByVal sender As Object, ByVal e As PingCompletedEventArgs)
 
         RaiseEvent PingRecieved(e)
+        CType(sender, Ping).Dispose()
 
     End Sub
 

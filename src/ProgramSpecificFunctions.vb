@@ -146,6 +146,7 @@ Module ProgramSpecificFunctions
 				' update and quit sequence.
 				strWholeOutput = sReader.ReadToEnd()
 			End Using
+			p.Dispose()
 
 			Return strWholeOutput
 		Catch ex As Exception

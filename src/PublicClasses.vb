@@ -52,7 +52,7 @@ Module UpdateChecker
 
     Public Function IsUpdateAvailable(ByVal versionToCompareTo As String) As Boolean
         Try
-            If versionToCompareTo.Substring(0, 6) = "Error:" Then
+            If versionToCompareTo.StartsWith("Error:") Then
                 Return False
             End If
             ' Version compares part by part as numbers, so 1.10 is newer than 1.9. Text that is
@@ -73,7 +73,7 @@ Module UpdateChecker
 
     Public Function GetVersionInfoText(ByVal versionToCompareTo As String) As String
         Try
-            If versionToCompareTo.Substring(0, 6) = "Error:" Then
+            If versionToCompareTo.StartsWith("Error:") Then
                 Return "Unable to check for updates."
             End If
             ' Version ranks a missing part below zero, so "1.2" is older than "1.2.0". Both

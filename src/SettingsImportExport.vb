@@ -69,6 +69,8 @@ Module SettingsImportExport
 
                     Config.Store()
 
+                Else
+                    Exit Sub
                 End If
             Else
 

@@ -15,6 +15,7 @@ Public Class SplitContainerEx
     Public Sub New()
         ResizeRedraw = True
         DoubleBuffered = True
+        SplitterWidth = 5
     End Sub
 
     ''' <summary>

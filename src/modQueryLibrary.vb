@@ -86,6 +86,7 @@ Public Class NWNServerQuery
         Catch ex As Exception
 
         End Try
+        udpClient.Close()
 
     End Sub
 

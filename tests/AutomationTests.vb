@@ -42,15 +42,18 @@ Public Class AutomationTests
         Expect(Function() OutputOf(server).Contains("Command: say 'from a file'"))
     End Sub
 
-    ''' <summary>profileswitch.txt switches to the named profile.</summary>
+    ''' <summary>profileswitch.txt switches to the named profile, one that lacks the keep-alive and timed backup options too, and back.</summary>
     <Fact>
     Public Sub RemoteProfileSwitchFile()
         Dim other As String = UseProfile("CheckStatusInterval", "7")
-        UseProfile()
+        File.WriteAllText(other, Text.RegularExpressions.Regex.Replace(File.ReadAllText(other), "<ConfigValues>\s*<OptionName>(RestartIfNotRunning|TimedBackup)</OptionName>.*?</ConfigValues>", "", Text.RegularExpressions.RegexOptions.Singleline))
+        Dim first As String = UseProfile()
         Dim main = MainForm
         Trigger("profileswitch.txt", other)
         Expect(Function() _Game_Server_Manager.My.MySettings.Default.Profile = other AndAlso main.Text.EndsWith(Path.GetFileNameWithoutExtension(other)))
         Assert.Equal("7", Config.GetOption("CheckStatusInterval"))
+        Trigger("profileswitch.txt", first)
+        Expect(Function() _Game_Server_Manager.My.MySettings.Default.Profile = first)
     End Sub
 
     ''' <summary>A console line holding TelnetCMDBackup starts a backup.</summary>
@@ -80,7 +83,16 @@ Public Class AutomationTests
         Click(main.butRefreshStatus)
         Expect(Function() main.lblStatus.Text = "Online")
         Ui(Sub() main.dteNexTelnetBroadcast = Now)
-        Expect(Function() OutputOf(server).Contains("Command: say '"))
+        Expect(Function() OutputOf(server).Contains("Command: say 'first'"))
+        Ui(Sub() main.dteNexTelnetBroadcast = Now)
+        Expect(Function() OutputOf(server).Contains("Command: say 'second'"))
+        ' A shorter list loaded after the second command starts again from its first.
+        Ui(Sub()
+               Config.SetOption("TelnetBroadcastCommands", "say 'only'")
+               main.LoadTelnetCommandList()
+               main.dteNexTelnetBroadcast = Now
+           End Sub)
+        Expect(Function() OutputOf(server).Contains("Command: say 'only'"))
     End Sub
 
     ''' <summary>Discord gets the online and players notices, log lines, and the offline notice.</summary>
@@ -131,6 +143,11 @@ Public Class AutomationTests
         Click(editor.butSave)
         Click(main.butRefreshStatus)
         Expect(Function() File.Exists(output) AndAlso File.ReadAllText(output) = "Alpha Online: 2/8 Ann (5), Bo (3)")
+        ' A query that fails leaves no players behind.
+        Ui(Sub() Config.SetOption("QueryIP", "127.0.0.1"))
+        Click(main.butRefreshStatus)
+        Expect(Function() File.ReadAllText(output).StartsWith("Error retrieving server info"))
+        Assert.DoesNotContain("Ann", File.ReadAllText(output))
     End Sub
 
     ''' <summary>backup.txt backs up; restart.txt restarts the server; parm2.txt restarts it with parameter set #2; update.txt runs maintenance.</summary>

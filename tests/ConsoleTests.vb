@@ -15,7 +15,7 @@ Public Class ConsoleTests
         Click(main.cmdTelnetSend)
     End Sub
 
-    ''' <summary>Telnet: Connect answers login and password, a sent command shows its answer, Disconnect closes.</summary>
+    ''' <summary>Telnet: Connect answers login and password after the server's option negotiation, whose bytes are not shown; a sent command shows its answer, Disconnect closes.</summary>
     <Fact>
     Public Sub TelnetConsoleLogsInSendsAndDisconnects()
         ConsoleProfile(0)
@@ -24,6 +24,7 @@ Public Class ConsoleTests
         Click(main.butTelnetStart)
         Expect(Function() main.txtTelnetReceive.Text.Contains("Logged in."))
         Assert.Equal("Connected", Ui(Function() main.lblTelnetStatus.Text))
+        Assert.DoesNotContain(vbNullChar, Ui(Function() main.txtTelnetReceive.Text))
         Send(main, "plys")
         Expect(Function() main.txtTelnetReceive.Text.Contains("Players connected (2): Ann, Bo"))
         Click(main.butTelnetStop)

@@ -83,6 +83,10 @@ Public Class MaintenanceTests
         Using archive As New Ionic.Zip.ZipFile(Directory.GetFiles(backups, "*" & Path.GetFileName(first) & ".zip").Single())
             Assert.Equal({"a.txt", "sub/a.txt", "sub/deeper/d.txt"}, archive.Entries.Where(Function(entry) Not entry.IsDirectory).Select(Function(entry) entry.FileName).OrderBy(Function(name) name))
         End Using
+        ' Unzipped, into a destination not made yet, the subfolders come along too.
+        Dim copy As String = Path.Combine(backups, "copy")
+        Assert.True(New _Game_Server_Manager.FolderSync With {.SourceFolder = first, .DestinationFolder = copy, .IncludeSubFolders = True, .ZipFiles = False}.Sync())
+        Assert.Equal("d", File.ReadAllText(Path.Combine(copy, "sub", "deeper", "d.txt")))
     End Sub
 
     ''' <summary>Quick Tasks "Run maintenance program" runs RunBeforeStartProgram with RunBeforeStartCommand.</summary>

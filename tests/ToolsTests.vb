@@ -43,6 +43,24 @@ Public Class ToolsTests
         Post(Sub() editor.butSave.PerformClick())
         Assert.Equal("Value saved successfully!", TakeMessageBox())
         Assert.Equal("[Server]" & vbCrLf & "Mod=alpha" & vbCrLf & "Mod=gamma" & vbCrLf & "Name=Alpha" & vbCrLf, File.ReadAllText(ini))
+        ' Browse while a parse runs is refused.
+        Post(Sub()
+                 parser.ParseFiles()
+                 parser.butBrowse.PerformClick()
+             End Sub)
+        Assert.Equal("Please wait until parsing is complete.", TakeMessageBox())
+        ' A file with LF line ends and no newline at its end, where the section's name and the key's name appear first inside another key.
+        Dim other As String = Path.Combine(folder, "Other.ini")
+        File.WriteAllText(other, "[Main]" & vbLf & "ServerName=Server" & vbLf & "[Server]" & vbLf & "Name=Beta")
+        Expect(Function() Not parser.bgwProcessFiles.IsBusy)
+        Ui(Sub() parser.ParseFiles())
+        Expect(Function() parser.lstINI.Items.Count = 5)
+        Ui(Sub() parser.lstINI.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(3).Text = "Beta").Selected = True)
+        editor = Form(Function() _Game_Server_Manager.My.MyProject.Forms.GRAVINIParserEditField)
+        Ui(Sub() editor.txtValue.Text = "Gamma")
+        Post(Sub() editor.butSave.PerformClick())
+        Assert.Equal("Value saved successfully!", TakeMessageBox())
+        Assert.Equal("[Main]" & vbLf & "ServerName=Server" & vbLf & "[Server]" & vbLf & "Name=Gamma", File.ReadAllText(other))
         Ui(Sub() parser.Close())
     End Sub
 
@@ -51,7 +69,7 @@ Public Class ToolsTests
     Public Sub IniParserFriendlyNamesExportAndImport()
         Dim folder As String = NewFolder("gsm-grav-")
         Dim ini As String = Path.Combine(Directory.CreateDirectory(Path.Combine(folder, "CAGGame", "Config")).FullName, "Game.ini")
-        File.WriteAllText(ini, "[Server]" & vbCrLf & "Name=Alpha" & vbCrLf & "Port=7777" & vbCrLf)
+        File.WriteAllText(ini, "[Server]" & vbCrLf & "Name=Alpha" & vbCrLf & "Port=7777" & vbCrLf & "Port=7778" & vbCrLf)
         File.Delete(Common.ProgPath & "GRAVConfigList.txt")
         UseProfile("ProgramLocation", Path.Combine(folder, "gameserver").Replace("/", "\"))
         Dim main = MainForm
@@ -64,7 +82,7 @@ Public Class ToolsTests
            End Sub)
         Dim parser = Form(Function() _Game_Server_Manager.My.MyProject.Forms.GRAVINIParser)
         Ui(Sub() parser.chkShowFriendlyOnly.Checked = False)
-        Expect(Function() parser.lstINI.Items.Count = 2)
+        Expect(Function() parser.lstINI.Items.Count = 3)
         Ui(Sub() parser.lstINI.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(2).Text = "Port").Selected = True)
         Dim editor = Form(Function() _Game_Server_Manager.My.MyProject.Forms.GRAVINIParserEditField)
         Ui(Sub() editor.txtFriendlyName.Text = "Server port")
@@ -72,29 +90,34 @@ Public Class ToolsTests
         Assert.Equal("Friendly name added!", TakeMessageBox())
         Ui(Sub() editor.Close())
         Ui(Sub() parser.chkShowFriendlyOnly.Checked = True)
-        Expect(Function() parser.lstINI.Items.Count = 1 AndAlso parser.lstINI.Items(0).Text = "Server port")
+        Expect(Function() parser.lstINI.Items.Count = 2 AndAlso parser.lstINI.Items(0).Text = "Server port")
+        ' Sorted by value, highest first, the export still names each duplicate key by its place in the file.
+        For Each unused In {1, 2}
+            Ui(Sub() parser.lstINI.GetType().GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(parser.lstINI, {New ColumnClickEventArgs(3)}))
+        Next
+        Assert.Equal("7778", Ui(Function() parser.lstINI.Items(0).SubItems(3).Text))
         Dim export As String = Path.Combine(folder, "settings.gex")
         Post(Sub() parser.butExport.PerformClick())
         TakeMessageBox()
         AnswerFileDialog(export)
         Assert.Equal("Export completed successfully!", TakeMessageBox())
-        Assert.Equal("Server,,Port,," & ini & ",,7777,,1", File.ReadAllText(export))
-        File.WriteAllText(ini, "[Server]" & vbCrLf & "Name=Alpha" & vbCrLf & "Port=1" & vbCrLf)
+        Assert.Equal("Server,,Port,," & ini & ",,7778,,2" & vbCrLf & "Server,,Port,," & ini & ",,7777,,1", File.ReadAllText(export))
+        File.WriteAllText(ini, "[Server]" & vbCrLf & "Name=Alpha" & vbCrLf & "Port=1" & vbCrLf & "Port=2" & vbCrLf)
         Post(Sub() parser.butImport.PerformClick())
         AnswerFileDialog(export)
         Assert.Equal("Import completed successfully!", TakeMessageBox())
-        Assert.Contains("Port=7777" & vbCrLf, File.ReadAllText(ini))
+        Assert.Equal("[Server]" & vbCrLf & "Name=Alpha" & vbCrLf & "Port=7777" & vbCrLf & "Port=7778" & vbCrLf, File.ReadAllText(ini))
         Ui(Sub() parser.Close())
     End Sub
 
     ''' <summary>The GRAV command line generator reads ProgramParameters into its controls, rebuilds the line as they change; Set stores it and Copy puts it on the clipboard.</summary>
     <Fact>
     Public Sub GravCommandLineReadsRebuildsAndSets()
-        UseProfile("ProgramParameters", "brokerstart?steamsockets?Port=7777?PeerPort=7778?QueryPort=27015?MaxPlayers=32?ServerName=""Alpha""?allowpvp=1?DoBaseDecay=0 -seekfreeloadingserver")
+        UseProfile("ProgramParameters", "brokerstart?steamsockets?Port=7777?PeerPort=7778?QueryPort=27015?MaxPlayers=32?ServerName=""Alpha - EU?""?allowpvp=1?DoBaseDecay=0 -seekfreeloadingserver")
         Dim generator = Form(Function() _Game_Server_Manager.My.MyProject.Forms.GravCommandLine)
         Ui(Sub()
                Assert.Equal(7777D, generator.numPort.Value)
-               Assert.Equal("Alpha", generator.txtServerName.Text)
+               Assert.Equal("Alpha - EU?", generator.txtServerName.Text)
                Assert.True(generator.chkPVP.Checked)
                generator.numMaxPlayers.Value = 40
                Assert.Contains("?MaxPlayers=40?", generator.txtCommandLine.Text)
@@ -108,12 +131,17 @@ Public Class ToolsTests
         Ui(Sub() generator.Close())
     End Sub
 
-    ''' <summary>The NWN command line generator does the same for Neverwinter Nights options.</summary>
+    ''' <summary>The NWN command line generator lists the modules beside the server and does the same for Neverwinter Nights options.</summary>
     <Fact>
     Public Sub NwnCommandLineReadsAndRebuilds()
-        UseProfile("ProgramParameters", "-servername ""Alpha"" -port 5121 -maxclients 12 -minlevel 1 -maxlevel 20")
+        Dim nwn As String = NewFolder("gsm-nwn-")
+        Dim modules As String = Directory.CreateDirectory(Path.Combine(nwn, "modules")).FullName
+        File.WriteAllText(Path.Combine(modules, "Alpha.mod"), "")
+        File.WriteAllText(Path.Combine(modules, "Beta.mod"), "")
+        UseProfile("ProgramParameters", "-servername ""Alpha"" -port 5121 -maxclients 12 -minlevel 1 -maxlevel 20", "ProgramLocation", Path.Combine(nwn, "nwserver"))
         Dim generator = Form(Function() _Game_Server_Manager.My.MyProject.Forms.NWNCommandLine)
         Ui(Sub()
+               Assert.Equal({"Alpha", "Beta"}, generator.cboModule.Items.Cast(Of String))
                Assert.Equal("Alpha", generator.txtServerName.Text)
                Assert.Equal(12D, generator.numMaxPlayers.Value)
                generator.numPort.Value = 5122

@@ -25,7 +25,9 @@ Namespace CustomConfig
             If System.IO.File.Exists(ConfigFile) Then
                 'load our existing config file
                 DSoptions.ReadXml(ConfigFile)
-            Else
+            End If
+            ' A file stored with no options holds no table, so it gets a new one as a new file does.
+            If DSoptions.Tables("ConfigValues") Is Nothing Then
                 'make a brand new one
                 Dim dtOptions As New DataTable("ConfigValues")
                 dtOptions.Columns.Add("OptionName", System.Type.GetType("System.String"))

@@ -118,7 +118,9 @@ Module GameServer
                        stream.Write(bytes, 0, bytes.Length)
                        Thread.Sleep(50)
                    End Sub
-        send("login: ")
+        ' Like a telnet server, it opens with option negotiation (IAC WILL SUPPRESS-GO-AHEAD) ahead of the prompt.
+        Dim greeting As Byte() = Encoding.GetEncoding("iso-8859-1").GetBytes(ChrW(255) & ChrW(251) & ChrW(3) & "login: ")
+        stream.Write(greeting, 0, greeting.Length)
         Dim user As String = reader.ReadLine()
         send("password: ")
         If reader.ReadLine() <> Options("telnetpassword") Then
