@@ -460,11 +460,13 @@ Public Class ConfigParser
                 Return False
             End If
             OccurranceStartAt = SectionStartsAt
-            ' Each pass finds the next line that starts with the key and "=" after the previous
-            ' hit, starting from the section's header; the hit is the line feed before the key.
-            ' Occurrance 2 therefore skips the first match.
+            ' Each pass finds the next place the key and "=" start a line, after blanks only, past
+            ' the previous hit, starting from the section's header; text inside a longer key, a
+            ' value or a comment is passed over. Occurrance 2 therefore skips the first match.
             For count = 1 To Occurrance
-                OccurranceStartAt = InStr(CInt(OccurranceStartAt + 1), ConfigFileData, vbLf & Key & "=")
+                Do
+                    OccurranceStartAt = InStr(CInt(OccurranceStartAt + 1), ConfigFileData, Key & "=")
+                Loop Until OccurranceStartAt < 1 OrElse Trim(Mid(ConfigFileData, InStrRev(ConfigFileData, vbLf, CInt(OccurranceStartAt)) + 1, CInt(OccurranceStartAt) - InStrRev(ConfigFileData, vbLf, CInt(OccurranceStartAt)) - 1)) = ""
                 If OccurranceStartAt < 1 Then
                     If ListViewIndex <> -1 Then MsgBox("Could not locate occurrance " & Occurrance & " of the key '" & Key & "' in the config file. Save failed.", MsgBoxStyle.Exclamation)
                     Return False
@@ -472,7 +474,7 @@ Public Class ConfigParser
             Next
 
             'get the end of the key's line: its CRLF or LF, or the end of a file with no newline after it
-            NextCRStartsAt = InStr(CInt(OccurranceStartAt + 1), ConfigFileData, vbLf)
+            NextCRStartsAt = InStr(CInt(OccurranceStartAt), ConfigFileData, vbLf)
             If NextCRStartsAt < 1 Then NextCRStartsAt = Len(ConfigFileData) + 1
             If Mid(ConfigFileData, NextCRStartsAt - 1, 1) = vbCr Then NextCRStartsAt -= 1
 
@@ -486,7 +488,7 @@ Public Class ConfigParser
             ' The key's whole line up to its line end is replaced, so text after the old value,
             ' such as a trailing comment, is dropped. With "Port=7777 ;x" and Value "8000",
             ' the line becomes "Port=8000".
-            NewSection = Mid(ConfigFileData, 1, OccurranceStartAt) & StringToReplace & Mid(ConfigFileData, NextCRStartsAt)
+            NewSection = Mid(ConfigFileData, 1, OccurranceStartAt - 1) & StringToReplace & Mid(ConfigFileData, NextCRStartsAt)
             My.Computer.FileSystem.WriteAllText(ConfigFile, NewSection, False)
 
             If ListViewIndex <> -1 Then
