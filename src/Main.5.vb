@@ -317,7 +317,7 @@ Partial Public Class Main
 
     Private Sub butStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butStop.Click
         'Turn off 'Restart If Not Running' setting (keep alive)
-        If CBool(CustomConfig.Config.GetOption("RestartIfNotRunning", "")) = True Then
+        If CBool(CustomConfig.Config.GetOption("RestartIfNotRunning", "False")) = True Then
             Dim intMsgBox As Integer
             ' MsgBox returns 6 for Yes, 7 for No and 2 for Cancel. DefaultButton3 makes Cancel the
             ' default. No stops the server but leaves keep-alive on.

@@ -126,7 +126,7 @@ Module ProcessManipulationFunctions
 
                     'Only attempt to restart if 'Restart if not running' is selected, the cooldown time before restarts after a manual stop
                     ' has finished, and a maintenance stop/restart isn't happening.
-                    If CBool(Config.GetOption("RestartIfNotRunning", "")) = True And Main.bolDelayBeforeRestartInProgress = False And Not Main.bgwPerformMaintenance.IsBusy And Not Main.bgwRunBeforeStartCheck.IsBusy Then
+                    If CBool(Config.GetOption("RestartIfNotRunning", "False")) = True And Main.bolDelayBeforeRestartInProgress = False And Not Main.bgwPerformMaintenance.IsBusy And Not Main.bgwRunBeforeStartCheck.IsBusy Then
                         'Forcibly restart server if it's not running since the process manager detected it as offline.
                         KillProcessWithFileName(strEXEPath)
 
@@ -171,7 +171,7 @@ Module ProcessManipulationFunctions
 
                     'Only attempt to restart if 'Restart if not running' is selected and the cooldown time before restarts after a manual stop
                     ' has finished, and a maintenance stop/restart isn't happening.
-                    If CBool(Config.GetOption("RestartIfNotRunning", "")) = True And Main.bolDelayBeforeRestartInProgress = False And Not Main.bgwPerformMaintenance.IsBusy And Not Main.bgwRunBeforeStartCheck.IsBusy Then
+                    If CBool(Config.GetOption("RestartIfNotRunning", "False")) = True And Main.bolDelayBeforeRestartInProgress = False And Not Main.bgwPerformMaintenance.IsBusy And Not Main.bgwRunBeforeStartCheck.IsBusy Then
                         'Forcibly restart server if it's not running since the process manager detected it as offline.
                         KillProcessWithFileName(strEXEPath)
 
