@@ -1,4 +1,0 @@
-Partial Class Settings
-    Inherits System.Windows.Forms.Form
-
-End Class
