@@ -466,7 +466,7 @@ Public Class ConfigParser
             For count = 1 To Occurrance
                 Do
                     OccurranceStartAt = InStr(CInt(OccurranceStartAt + 1), ConfigFileData, Key & "=")
-                Loop Until OccurranceStartAt < 1 OrElse Trim(Mid(ConfigFileData, InStrRev(ConfigFileData, vbLf, CInt(OccurranceStartAt)) + 1, CInt(OccurranceStartAt) - InStrRev(ConfigFileData, vbLf, CInt(OccurranceStartAt)) - 1)) = ""
+                Loop Until OccurranceStartAt < 1 OrElse Trim(Mid(ConfigFileData, InStrRev(ConfigFileData, vbLf, OccurranceStartAt) + 1, OccurranceStartAt - InStrRev(ConfigFileData, vbLf, OccurranceStartAt) - 1)) = ""
                 If OccurranceStartAt < 1 Then
                     If ListViewIndex <> -1 Then MsgBox("Could not locate occurrance " & Occurrance & " of the key '" & Key & "' in the config file. Save failed.", MsgBoxStyle.Exclamation)
                     Return False

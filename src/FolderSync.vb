@@ -286,9 +286,9 @@ Public Class FolderSync
                                     ">", " "),
                                     "|", " "),
                                     """", "'"),
-                                    Chr(13) & Chr(10), ""),
-                                    Chr(10), ""),
-                                    Chr(13), "")
+                                    vbCrLf, ""),
+                                    vbLf, ""),
+                                    vbCr, "")
         Catch ex As Exception
             ConvertStringToFilename = strString
         End Try

@@ -45,7 +45,7 @@ Namespace FreelancerQuery
             PlayerCount = BitConverter.ToInt32(bytReply, 24)
             Dim intNameOffset As Integer = BitConverter.ToInt32(bytReply, 28) + 4
             Dim intNameSize As Integer = BitConverter.ToInt32(bytReply, 32)
-            Name = Encoding.Unicode.GetString(bytReply, intNameOffset, intNameSize).TrimEnd(ChrW(0))
+            Name = Encoding.Unicode.GetString(bytReply, intNameOffset, intNameSize).TrimEnd(vbNullChar)
             Return True
         End Function
     End Class

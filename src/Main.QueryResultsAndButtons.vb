@@ -326,9 +326,9 @@ Partial Public Class Main
             'No = 7
             'Cancel = 2
 
-            If intMsgBox = 2 Then
+            If intMsgBox = MsgBoxResult.Cancel Then
                 Exit Sub
-            ElseIf intMsgBox = 6 Then
+            ElseIf intMsgBox = MsgBoxResult.Yes Then
                 chkAutoRestartIfNotRunning.Checked = False
                 CustomConfig.Config.SetOption("RestartIfNotRunning", False)
                 ' Stored so the choice survives a restart of this tool.

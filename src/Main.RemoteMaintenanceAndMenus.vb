@@ -116,7 +116,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub butGravCommandLineGen_Click_1(sender As Object, e As EventArgs) Handles butGravCommandLineGen.Click
+    Private Sub butGravCommandLineGen_Click(sender As Object, e As EventArgs) Handles butGravCommandLineGen.Click
         On Error Resume Next
         GravCommandLine.Show()
     End Sub
@@ -309,7 +309,7 @@ Partial Public Class Main
         EmpyrionTelnetParser.Show()
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles butEmpyrionPlayers.Click
+    Private Sub butEmpyrionPlayers_Click(sender As Object, e As EventArgs) Handles butEmpyrionPlayers.Click
         TelnetSend("plys")
         tabMain.SelectedIndex = 1
     End Sub

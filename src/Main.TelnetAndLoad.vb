@@ -319,9 +319,9 @@ Partial Public Class Main
                 streamDataString = encoding.GetString(data, 0, bytesRead)
 
                 streamDataString = streamDataString.Replace(vbNullChar, "")
-                streamDataString = streamDataString.Replace(Chr(13), "")
+                streamDataString = streamDataString.Replace(vbCr, "")
                 streamDataString = streamDataString.Replace(vbLf, vbNewLine)
-                streamDataString = streamDataString.Replace(Chr(12), "")
+                streamDataString = streamDataString.Replace(vbFormFeed, "")
 
                 'Look for prompt at the end of a new string
                 If streamDataString.Trim.Length > 0 Then

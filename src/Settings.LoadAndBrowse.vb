@@ -307,7 +307,7 @@ Partial Public Class Settings
         End If
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles butRunBeforeStartBrowse.Click
+    Private Sub butRunBeforeStartBrowse_Click(sender As Object, e As EventArgs) Handles butRunBeforeStartBrowse.Click
         On Error Resume Next
         'Pre start application chosen
         dlgBrowse.Title = "Select the location of the program"

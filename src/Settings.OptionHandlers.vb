@@ -213,7 +213,7 @@ Partial Public Class Settings
     End Sub
 
     ' ActivateGraphs
-    Private Sub cmdClearGraphs_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClearGraphs.Click
+    Private Sub cmdClearGraphs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClearGraphs.Click
 
         ' If the user clearly wants to remove the data we have for the graphs, then lets :D
         My.Forms.Main.ClearChartData()

@@ -138,7 +138,7 @@ Public Module Harness
         Return {"update", "backup", "start", "stop", "restart", "parm1", "parm2", "telnetsend", "profileswitch"}.All(Function(name) Not File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name & ".txt")))
     End Function
 
-    ''' <summary>A new folder holding a copy of the game server stand-in, for jobs that write beside it.</summary>
+    ''' <summary>A new folder holding a copy of the game server stand-in, for tests that write beside it.</summary>
     Public Function GameServerCopy() As String
         Dim folder As String = NewFolder("gsm-server-")
         Dim copy As String = Path.Combine(folder, "gameserver")

@@ -151,7 +151,7 @@ Module GameServer
             Dim size As Integer = reader.ReadInt32()
             Dim id As Integer = reader.ReadInt32()
             Dim type As Integer = reader.ReadInt32()
-            Dim body As String = Encoding.UTF8.GetString(reader.ReadBytes(size - 8)).TrimEnd(ChrW(0))
+            Dim body As String = Encoding.UTF8.GetString(reader.ReadBytes(size - 8)).TrimEnd(vbNullChar)
             If type = 3 Then
                 authed = (body = Options("rconpassword"))
                 Console.WriteLine("RCON login " & If(authed, "accepted", "refused"))

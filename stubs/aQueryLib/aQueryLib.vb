@@ -133,7 +133,7 @@ Public Class aQueryLib
                 client.Client.ReceiveTimeout = Timeout
                 client.Connect(_Host, _Port)
                 Dim reply As String = Encoding.UTF8.GetString(Exchange(client, Encoding.ASCII.GetBytes("\status\")))
-                Dim parts As String() = reply.Trim(ChrW(0)).Split("\"c)
+                Dim parts As String() = reply.Trim(vbNullChar).Split("\"c)
                 Dim values As New Dictionary(Of String, String)
                 For i As Integer = 1 To parts.Length - 2 Step 2
                     values(parts(i)) = parts(i + 1)
