@@ -9,6 +9,11 @@ Public Class ToolsTests
                   End Function)
     End Function
 
+    ''' <summary>Clicks a column header of a list, as a user does to sort by it.</summary>
+    Private Sub ClickColumn(list As ListView, column As Integer)
+        Ui(Sub() list.GetType().GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {New ColumnClickEventArgs(column)}))
+    End Sub
+
     ''' <summary>The INI parser reads a folder, filters, sorts every column both ways (Occurrence too), and its edit window saves a value into the file.</summary>
     <Fact>
     Public Sub IniParserSortsAndSavesEditedValue()
@@ -31,9 +36,8 @@ Public Class ToolsTests
                parser.txtFilterValue.Text = ""
            End Sub)
         For column As Integer = 0 To parser.lstINI.Columns.Count - 1
-            Dim index As Integer = column
-            Ui(Sub() parser.lstINI.GetType().GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(parser.lstINI, {New ColumnClickEventArgs(index)}))
-            Ui(Sub() parser.lstINI.GetType().GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(parser.lstINI, {New ColumnClickEventArgs(index)}))
+            ClickColumn(parser.lstINI, column)
+            ClickColumn(parser.lstINI, column)
             Assert.Equal(3, Ui(Function() parser.lstINI.Items.Count))
         Next
         Assert.Equal("2", Ui(Function() parser.lstINI.Items(0).SubItems(5).Text))
@@ -92,9 +96,8 @@ Public Class ToolsTests
         Ui(Sub() parser.chkShowFriendlyOnly.Checked = True)
         Expect(Function() parser.lstINI.Items.Count = 2 AndAlso parser.lstINI.Items(0).Text = "Server port")
         ' Sorted by value, highest first, the export still names each duplicate key by its place in the file.
-        For Each unused In {1, 2}
-            Ui(Sub() parser.lstINI.GetType().GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(parser.lstINI, {New ColumnClickEventArgs(3)}))
-        Next
+        ClickColumn(parser.lstINI, 3)
+        ClickColumn(parser.lstINI, 3)
         Assert.Equal("7778", Ui(Function() parser.lstINI.Items(0).SubItems(3).Text))
         Dim export As String = Path.Combine(folder, "settings.gex")
         Post(Sub() parser.butExport.PerformClick())
